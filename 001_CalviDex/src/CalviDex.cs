@@ -1,0 +1,141 @@
+using System;
+using System.Collections;
+using System.Runtime.InteropServices;
+
+namespace CalviDex
+{
+  #pragma warning disable 1591
+  [Guid("E5B0E87F-65F0-11D2-ACBA-0080ADA85544")]
+  public enum jsbbBorderStyleConstants
+  {
+    jsbbNone = 0,
+    jsbbSingleFlat = 1,
+    jsbbSingle3D = 2,
+    jsbbDouble3D = 3,
+  }
+  
+  [Guid("E5B0E880-65F0-11D2-ACBA-0080ADA85544")]
+  public enum jsbbButtonStyleConstants
+  {
+    jsbbDouble = 0,
+    jsbbSingle = 1,
+  }
+  
+  [Guid("E5B0E881-65F0-11D2-ACBA-0080ADA85544")]
+  public enum jsbbHitTestConstants
+  {
+    jsbbHTNone = 0,
+    jsbbHTButtonGroupHeader = 1,
+    jsbbHTGroupItem = 2,
+    jsbbHTButtonGroup = 3,
+    jsbbHTScrollDown = 4,
+    jsbbHTScrollUp = 5,
+  }
+  
+  [Guid("E5B0E870-65F0-11D2-ACBA-0080ADA85544")]
+  public enum jsbbStyleConstants
+  {
+    jsbbLargeIcons = 0,
+    jsbbSmallIcons = 1,
+  }
+  
+  [ComImport()]
+  [InterfaceType(ComInterfaceType.InterfaceIsIDispatch)]
+  [Guid("E5B0E882-65F0-11D2-ACBA-0080ADA85544")]
+  [TypeLibType(TypeLibTypeFlags.FHidden | TypeLibTypeFlags.FNonExtensible | TypeLibTypeFlags.FDispatchable)]
+  public interface __ButtonBar
+  {
+    [PreserveSig()]
+    [TypeLibFunc(TypeLibFuncFlags.FUiDefault)]
+    [DispId(1)]
+    void ItemClick([MarshalAs(UnmanagedType.Interface), In()] JSGroupItem Item);
+    
+    [PreserveSig()]
+    [DispId(2)]
+    void GroupClick([MarshalAs(UnmanagedType.Interface), In()] JSButtonGroup ButtonGroup);
+    
+    [PreserveSig()]
+    [DispId(3)]
+    void Click();
+    
+    [PreserveSig()]
+    [DispId(4)]
+    void DblClick();
+    
+    [PreserveSig()]
+    [DispId(5)]
+    void MouseDown([In(), Out()] ref short Button, [In(), Out()] ref short Shift, [In(), Out()] ref float X, [In(), Out()] ref float Y);
+    
+    [PreserveSig()]
+    [DispId(6)]
+    void MouseMove([In(), Out()] ref short Button, [In(), Out()] ref short Shift, [In(), Out()] ref float X, [In(), Out()] ref float Y);
+    
+    [PreserveSig()]
+    [DispId(7)]
+    void MouseUp([In(), Out()] ref short Button, [In(), Out()] ref short Shift, [In(), Out()] ref float X, [In(), Out()] ref float Y);
+  }
+  
+  [ComImport()]
+  [Guid("E5B0E878-65F0-11D2-ACBA-0080ADA85544")]
+  [TypeLibType(TypeLibTypeFlags.FHidden | TypeLibTypeFlags.FDual | TypeLibTypeFlags.FNonExtensible | TypeLibTypeFlags.FDispatchable)]
+  public interface _JSImages : IEnumerable
+  {
+    [DispId(1610809351)]
+    [return: MarshalAs(UnmanagedType.Interface)]
+    JSImage Add([MarshalAs(UnmanagedType.Interface), In(), Out()] ref stdole.StdPicture Picture, [Optional(), In(), Out()] ref short Index, [Optional(), MarshalAs(UnmanagedType.BStr), In(), Out()] ref string Key);
+    
+    [DispId(1610809355)]
+    void Remove([MarshalAs(UnmanagedType.Struct), In()] Object Index);
+    
+    [DispId(-4)]
+    [TypeLibFunc(TypeLibFuncFlags.FHidden)]
+    [return: MarshalAs(UnmanagedType.CustomMarshaler, MarshalType="System.Runtime.InteropServices.CustomMarshalers.EnumeratorToEnumVariantMarshaler, CustomMarshalers, Version=2.0.0.0, Culture=neutral, PublicKeyToken=b03f5f7f11d50a3a")]
+    System.Collections.IEnumerator GetEnumerator();
+    
+    [DispId(1610809359)]
+    void Clear();
+  }
+  
+  [ComImport()]
+  [Guid("E5B0E86A-65F0-11D2-ACBA-0080ADA85544")]
+  [TypeLibType(TypeLibTypeFlags.FHidden | TypeLibTypeFlags.FDual | TypeLibTypeFlags.FNonExtensible | TypeLibTypeFlags.FDispatchable)]
+  public interface _JSGroupItems : IEnumerable
+  {
+    [DispId(1610809348)]
+    [return: MarshalAs(UnmanagedType.Interface)]
+    JSGroupItem Add([Optional(), In(), Out()] ref short Index, [MarshalAs(UnmanagedType.BStr), Optional(), In(), Out()] ref string Key, [MarshalAs(UnmanagedType.BStr), Optional(), In(), Out()] ref string Caption, [MarshalAs(UnmanagedType.Struct), Optional(), In(), Out()] ref Object LargeIcon, [MarshalAs(UnmanagedType.Struct), Optional(), In(), Out()] ref Object SmallIcon);
+    
+    [DispId(1610809350)]
+    void Clear();
+    
+    [DispId(-4)]
+    [TypeLibFunc(TypeLibFuncFlags.FHidden)]
+    [return: MarshalAs(UnmanagedType.CustomMarshaler, MarshalType="System.Runtime.InteropServices.CustomMarshalers.EnumeratorToEnumVariantMarshaler, CustomMarshalers, Version=2.0.0.0, Culture=neutral, PublicKeyToken=b03f5f7f11d50a3a")]
+    System.Collections.IEnumerator GetEnumerator();
+    
+    [DispId(1610809355)]
+    void Remove([MarshalAs(UnmanagedType.Struct), In(), Out()] ref Object Index);
+  }
+  
+  [ComVisible(false)]
+  public delegate void __ButtonBar_ItemClickEventHandler([MarshalAs(UnmanagedType.Interface), In()] JSGroupItem Item);
+  
+  [ComVisible(false)]
+  public delegate void __ButtonBar_GroupClickEventHandler([MarshalAs(UnmanagedType.Interface), In()] JSButtonGroup ButtonGroup);
+  
+  [ComVisible(false)]
+  public delegate void __ButtonBar_ClickEventHandler();
+  
+  [ComVisible(false)]
+  public delegate void __ButtonBar_DblClickEventHandler();
+  
+  [ComVisible(false)]
+  public delegate void __ButtonBar_MouseDownEventHandler([In(), Out()] ref short Button, [In(), Out()] ref short Shift, [In(), Out()] ref float X, [In(), Out()] ref float Y);
+  
+  [ComVisible(false)]
+  public delegate void __ButtonBar_MouseMoveEventHandler([In(), Out()] ref short Button, [In(), Out()] ref short Shift, [In(), Out()] ref float X, [In(), Out()] ref float Y);
+  
+  [ComVisible(false)]
+  public delegate void __ButtonBar_MouseUpEventHandler([In(), Out()] ref short Button, [In(), Out()] ref short Shift, [In(), Out()] ref float X, [In(), Out()] ref float Y);
+  #pragma warning restore 1591
+}

@@ -117,6 +117,102 @@ namespace CalviDex
     void Remove([MarshalAs(UnmanagedType.Struct), In(), Out()] ref Object Index);
   }
   
+  [ComImport()]
+  [Guid("E5B0E872-65F0-11D2-ACBA-0080ADA85544")]
+  [TypeLibType(TypeLibTypeFlags.FDual | TypeLibTypeFlags.FNonExtensible | TypeLibTypeFlags.FDispatchable)]
+  public interface JSGroupItem
+  {
+    [DispId(1745027072)]
+    string Caption { [return: MarshalAs(UnmanagedType.BStr)] [DispId(1745027072)] get; [param: MarshalAs(UnmanagedType.BStr), In()] [DispId(1745027072)] set; }
+    
+    [DispId(1745027073)]
+    string Key { [return: MarshalAs(UnmanagedType.BStr)] [DispId(1745027073)] get; [param: MarshalAs(UnmanagedType.BStr), In()] [DispId(1745027073)] set; }
+  }
+  
+  [ComImport()]
+  [Guid("E5B0E874-65F0-11D2-ACBA-0080ADA85544")]
+  [TypeLibType(TypeLibTypeFlags.FDual | TypeLibTypeFlags.FNonExtensible | TypeLibTypeFlags.FDispatchable)]
+  public interface JSButtonGroup
+  {
+    [DispId(1745027072)]
+    string Caption { [return: MarshalAs(UnmanagedType.BStr)] [DispId(1745027072)] get; [param: MarshalAs(UnmanagedType.BStr), In()] [DispId(1745027072)] set; }
+    
+    [DispId(1745027073)]
+    string Key { [return: MarshalAs(UnmanagedType.BStr)] [DispId(1745027073)] get; [param: MarshalAs(UnmanagedType.BStr), In()] [DispId(1745027073)] set; }
+    
+    [DispId(1745027074)]
+    JSGroupItems GroupItems { [return: MarshalAs(UnmanagedType.Interface)] [DispId(1745027074)] get; }
+  }
+  
+  [ComImport()]
+  [Guid("E5B0E876-65F0-11D2-ACBA-0080ADA85544")]
+  [TypeLibType(TypeLibTypeFlags.FDual | TypeLibTypeFlags.FNonExtensible | TypeLibTypeFlags.FDispatchable)]
+  public interface JSImage
+  {
+  }
+  
+  [ComImport()]
+  [Guid("E5B0E86C-65F0-11D2-ACBA-0080ADA85544")]
+  [CoClass(typeof(JSButtonGroupsClass))]
+  public interface JSButtonGroups : _JSButtonGroups
+  {
+  }
+  
+  [ComImport()]
+  [Guid("E5B0E86A-65F0-11D2-ACBA-0080ADA85544")]
+  [CoClass(typeof(JSGroupItemsClass))]
+  public interface JSGroupItems : _JSGroupItems
+  {
+  }
+  
+  [ComImport()]
+  [Guid("E5B0E878-65F0-11D2-ACBA-0080ADA85544")]
+  [CoClass(typeof(JSImagesClass))]
+  public interface JSImages : _JSImages
+  {
+  }
+  
+  [ComVisible(false)]
+  [ComEventInterface(typeof(__ButtonBar), typeof(__ButtonBar_EventProvider))]
+  [TypeLibType(TypeLibTypeFlags.FHidden)]
+  public interface __ButtonBar_Event
+  {
+    void add_ItemClick(__ButtonBar_ItemClickEventHandler CalviDex_ItemClickEvent);
+    
+    void remove_ItemClick(__ButtonBar_ItemClickEventHandler CalviDex_ItemClickEvent);
+    
+    void add_GroupClick(__ButtonBar_GroupClickEventHandler CalviDex_GroupClickEvent);
+    
+    void remove_GroupClick(__ButtonBar_GroupClickEventHandler CalviDex_GroupClickEvent);
+    
+    void add_Click(__ButtonBar_ClickEventHandler CalviDex_ClickEvent);
+    
+    void remove_Click(__ButtonBar_ClickEventHandler CalviDex_ClickEvent);
+    
+    void add_DblClick(__ButtonBar_DblClickEventHandler CalviDex_DblClickEvent);
+    
+    void remove_DblClick(__ButtonBar_DblClickEventHandler CalviDex_DblClickEvent);
+    
+    void add_MouseDown(__ButtonBar_MouseDownEventHandler CalviDex_MouseDownEvent);
+    
+    void remove_MouseDown(__ButtonBar_MouseDownEventHandler CalviDex_MouseDownEvent);
+    
+    void add_MouseMove(__ButtonBar_MouseMoveEventHandler CalviDex_MouseMoveEvent);
+    
+    void remove_MouseMove(__ButtonBar_MouseMoveEventHandler CalviDex_MouseMoveEvent);
+    
+    void add_MouseUp(__ButtonBar_MouseUpEventHandler CalviDex_MouseUpEvent);
+    
+    void remove_MouseUp(__ButtonBar_MouseUpEventHandler CalviDex_MouseUpEvent);
+  }
+  
+  [ComImport()]
+  [Guid("E5B0E87D-65F0-11D2-ACBA-0080ADA85544")]
+  [CoClass(typeof(ButtonBarClass))]
+  public interface ButtonBar : _ButtonBar, __ButtonBar_Event
+  {
+  }
+  
   [ComVisible(false)]
   public delegate void __ButtonBar_ItemClickEventHandler([MarshalAs(UnmanagedType.Interface), In()] JSGroupItem Item);
   

@@ -45,6 +45,17 @@ Partial Friend Class frmEPM
         Dim Rights As Integer
         Dim RightsText As String
     End Structure
+
+    Private Enum eLoadType
+        eActivated = 1
+    End Enum
+
+    Private Enum ChangeOperation
+        AddPermissions
+        EditUser
+        DeleteUser
+        RenameUser
+    End Enum
 #End Region
 
 #Region "Properties"

@@ -9,6 +9,59 @@ Partial Friend Class frmEPM
 	' Form Name: frmEPM
 	' Description: Main form
 	'**********************************************************************
+    Private Sub frmEPM_Load(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles Me.Load
+
+        On Error GoTo ErrorHandler
+
+        Dim DefaultOperation As New ComboType(0, "Update listed users and add missing users", "")
+        Dim ButtonGroup As CalviDex.JSButtonGroup
+
+        cboOperation.Items.Add(DefaultOperation)
+        cboOperation.Items.Add(New ComboType(1, "Add missing users only", ""))
+        cboOperation.Items.Add(New ComboType(2, "Modify listed users only", ""))
+        cboOperation.Items.Add(New ComboType(3, "Overwrite all permissions", ""))
+        cboOperation.SelectedItem = DefaultOperation
+
+        cboFolderType.Items.Add(New ComboType(0, "All Folders", ""))
+        cboFolderType.Items.Add(New ComboType(rdoDefaultFolders.olFolderInbox, "Inbox", ""))
+        cboFolderType.Items.Add(New ComboType(rdoDefaultFolders.olFolderCalendar, "Calendar", ""))
+        cboFolderType.Items.Add(New ComboType(rdoDefaultFolders.olFolderContacts, "Contacts", ""))
+        cboFolderType.Items.Add(New ComboType(rdoDefaultFolders.olFolderTasks, "Tasks", ""))
+        cboFolderType.SelectedIndex = 0
+
+        ButtonGroup = ButtonBar1.ButtonGroups.Add(1, "grpWelcome", "Welcome")
+        ButtonGroup.GroupItems.Add(1, "btnWelcome", "Welcome")
+        ButtonGroup = ButtonBar1.ButtonGroups.Add(2, "grpMailbox", "Mailboxes")
+        ButtonGroup.GroupItems.Add(1, "btnSingleFolderM", "Single Folder")
+        ButtonGroup.GroupItems.Add(2, "btnMultipleFoldersM", "Multiple Folders")
+        ButtonGroup.GroupItems.Add(3, "btnDeleteM", "Delete Permissions")
+        ButtonGroup.GroupItems.Add(4, "btnReportsM", "Reports")
+        ButtonGroup = ButtonBar1.ButtonGroups.Add(3, "grpPublic", "Public Folders")
+        ButtonGroup.GroupItems.Add(1, "btnSingleFolderP", "Single Folder")
+        ButtonGroup.GroupItems.Add(2, "btnMultipleFoldersP", "Multiple Folders")
+        ButtonGroup.GroupItems.Add(3, "btnDeleteP", "Delete Permissions")
+        ButtonGroup.GroupItems.Add(4, "btnSystemFoldersP", "System Folders")
+        ButtonGroup.GroupItems.Add(5, "btnReportsP", "Reports")
+
+        sChmFile = System.IO.Path.Combine(My.Application.Info.DirectoryPath, "EPM.htm")
+        bFldrAceEmpty = True
+        bFldrDeleteAceEmpty = True
+        bFldrReportAceEmpty = True
+        Panel2.BringToFront()
+        ' The licence check and the registry values run on the first tick.
+        tmrFormLoad.Enabled = True
+
+        On Error GoTo 0
+        Exit Sub
+
+ErrorHandler:
+        Select Case Err.Number
+            Case Else
+                LogError(Err.Number, Err.Description, "frmEPM", "frmEPM_Load " & Err.Source)
+                Resume Next
+        End Select
+    End Sub
+
     Private Sub tmrFormLoad_Tick(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles tmrFormLoad.Tick
 
 

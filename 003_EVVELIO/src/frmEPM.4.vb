@@ -49,6 +49,7 @@ EH:
         lvwUserListRemove.Items.Clear()
         lvwSelectedFolder.Items.Clear()
         EnableControls(False)
+        Panel1.BringToFront()
         JSGrpItm = eventArgs.item
         ' The mode key is kept so later handlers, such as cmdAdd_Click, can tell delete modes from
         ' grant modes.
@@ -57,6 +58,7 @@ EH:
             ' The welcome item gets only the common reset above and the common ending below, so
             ' the lists stay empty and the controls stay disabled.
             Case "btnWelcome"
+                Panel2.BringToFront()
             Case "btnSingleFolderM"
                 grbPermissions.Visible = True
                 grbRemoveList.Visible = False

@@ -61,8 +61,8 @@ Partial Friend Class frmEPM
     Private bActive As Boolean
 
     ''' <summary>
-    ''' These flags are separate fields from the right arrays above and start as False; the arrays
-    ''' themselves start as Nothing.
+    ''' These flags tell that the right arrays above hold no entry; the arrays start as Nothing, so the
+    ''' Load handler sets the flags True.
     ''' </summary>
     Private bFldrAceEmpty As Boolean
     Private bFldrDeleteAceEmpty As Boolean

@@ -306,7 +306,7 @@ EH:
                         bStoreExists = False
                         ' Every open store is compared, so a mailbox that is already in the
                         ' session is not added a second time as a delegate store.
-                        For i = 0 To RDO_Session.Stores.Count
+                        For i = 1 To RDO_Session.Stores.Count
                             RDOStore1 = RDO_Session.Stores.Item(i)
                             ' Entry IDs are compared with CompareEntryIDs rather than as strings,
                             ' because two different entry IDs can refer to the same MAPI store.
@@ -324,7 +324,7 @@ EH:
                             strDelegateSMTP = RDOAddressEntry.Address
                             RDOStore = RDO_Session.Stores.GetSharedMailbox(strDelegateSMTP)
                             bStoreExists = False
-                            For i = 0 To RDO_Session.Stores.Count
+                            For i = 1 To RDO_Session.Stores.Count
                                 RDOStore1 = RDO_Session.Stores.Item(i)
                                 If RDO_Session.CompareEntryIDs(RDOStore.EntryID, RDOStore1.EntryID) = True Then
                                     bStoreExists = True

@@ -159,4 +159,194 @@ Public Class JobTests
         End Using
     End Sub
 
+    <Fact>
+    Public Sub Job10_ApplyOneFolderIsTrialOnlyAndSaveChangesRewritesTheFolder()
+        Using p As New Program()
+            p.ClickItem("grpMailbox", "btnSingleFolderM")
+            p.SelectNode("Mailbox - Administrator", "Inbox")
+            Program.AnswerAddressBook("Bob Baker")
+            p.Form.cmdAdd.PerformClick()
+            p.SelectUser("Alice Archer")
+            p.Form.cmbRole.SelectedItem = "Editor"
+            Dim message As String = Nothing
+            Program.AnswerMessage(Sub(text) message = text)
+            p.Form.cmdApply.PerformClick()
+            Assert.Contains("TRIAL mode", message)
+            Assert.Equal(1025, p.Rights("Mailbox[admin]", "Top of Information Store/Inbox", "alice"))
+            Assert.Null(p.Rights("Mailbox[admin]", "Top of Information Store/Inbox", "bob"))
+
+            p.Invoke("SaveChanges")
+            For Each expected In {"Default=1024", "alice=1147", "sales=1051", "bob=1024", "admin=2043"}
+                Dim user = expected.Split("="c)
+                Assert.Equal(CInt(user(1)), p.Rights("Mailbox[admin]", "Top of Information Store/Inbox", user(0)))
+            Next
+            Assert.Contains("Administrator=Owner", Program.Rows(p.Form.lvwUserList))
+        End Using
+    End Sub
+
+    <Fact>
+    Public Sub Job11_ApplyManyFoldersGivesEveryCheckedFolderTheList()
+        Using p As New Program()
+            p.ClickItem("grpMailbox", "btnMultipleFoldersM")
+            p.SelectNode("Mailbox - Administrator", "Inbox")
+            p.Form.mnuGetFldrRights.PerformClick()
+            Program.AnswerAddressBook("Bob Baker")
+            p.Form.cmdAdd.PerformClick()
+            p.SelectUser("Bob Baker")
+            p.Form.cmbRole.SelectedItem = "Reviewer"
+            p.Node("Mailbox - Administrator", "Calendar").Checked = True
+            p.Node("Mailbox - Administrator", "Contacts").Checked = True
+            p.Invoke("SaveChanges")
+            For Each folder In {"Calendar", "Contacts"}
+                For Each expected In {"Default=1024", "alice=1025", "sales=1051", "bob=1025", "admin=2043"}
+                    Dim user = expected.Split("="c)
+                    Assert.Equal(CInt(user(1)), p.Rights("Mailbox[admin]", "Top of Information Store/" & folder, user(0)))
+                Next
+            Next
+            Assert.Null(p.Rights("Mailbox[admin]", "Top of Information Store/Tasks", "bob"))
+        End Using
+    End Sub
+
+    <Fact>
+    Public Sub Job12_DeleteRemovesListedUsersFromCheckedFoldersButNeverTheCurrentUser()
+        Using p As New Program()
+            p.ClickItem("grpMailbox", "btnDeleteM")
+            Program.AnswerAddressBook("Alice Archer", "Administrator")
+            p.Form.cmdAddRemove.PerformClick()
+            Assert.Equal({"Administrator", "Alice Archer"}, Program.Rows(p.Form.lvwUserListRemove).OrderBy(Function(r) r))
+            p.SelectNode("Mailbox - Carol Clark", "Inbox")
+            p.Form.mnuGetFldrRights.PerformClick()
+            Assert.Contains("Administrator=Owner", Program.Rows(p.Form.lvwSelectedFolder))
+            p.Node("Mailbox - Administrator", "Inbox").Checked = True
+            p.Node("Mailbox - Carol Clark", "Inbox").Checked = True
+            p.Invoke("SaveChanges")
+            Assert.Null(p.Rights("Mailbox[admin]", "Top of Information Store/Inbox", "alice"))
+            Assert.Equal(1051, p.Rights("Mailbox[admin]", "Top of Information Store/Inbox", "sales"))
+            Assert.Equal(2043, p.Rights("Mailbox[carol]", "Top of Information Store/Inbox", "admin"))
+        End Using
+    End Sub
+
+    <Fact>
+    Public Sub Job13_ReportListsFolderRightsForAllUsersOrTheListedOnes()
+        Using p As New Program()
+            p.ClickItem("grpMailbox", "btnReportsM")
+            Program.AnswerAddressBook("Bob Baker")
+            p.Form.cmdAddReport.PerformClick()
+            Assert.False(p.Form.chkAllUsers.Checked)
+            p.Invoke("FillFolders", True)
+            Dim report = Path.GetTempFileName()
+            For Each root As TreeNode In p.Form.trvMain.Nodes
+                p.Invoke("PrintReport", root, report, True, "", "")
+            Next
+            Dim text = File.ReadAllText(report)
+            Assert.Contains("\\Mailbox - Administrator\Inbox" & vbCrLf & vbTab & "Default : None" & vbCrLf, text)
+            Assert.Contains(vbTab & "Alice Archer : Reviewer" & vbCrLf & vbTab & vbTab & "CreateItems      NO" & vbCrLf & vbTab & vbTab & "ReadItems        YES", text)
+            Assert.Contains("\\Mailbox - Carol Clark\Inbox\Projects", text)
+
+            File.Delete(report)
+            Dim bob = p.Form.lvwUserListReport.Items(0)
+            For Each root As TreeNode In p.Form.trvMain.Nodes
+                p.Invoke("PrintReport", root, report, True, bob.Name, bob.Text)
+            Next
+            text = File.ReadAllText(report)
+            Assert.Contains("Bob Baker - \\Mailbox - Administrator\Inbox" & vbCrLf & vbTab & "Sales Team : Author", text)
+            Assert.DoesNotContain("Alice Archer", text)
+            File.Delete(report)
+        End Using
+    End Sub
+
+    <Fact>
+    Public Sub Job14_TreeMenusReadCheckExpandAndClear()
+        Using p As New Program()
+            p.ClickItem("grpMailbox", "btnMultipleFoldersM")
+            p.SelectNode("Mailbox - Administrator")
+            p.Form.mnuCheckAllChildren.PerformClick()
+            Assert.True(p.Node("Mailbox - Administrator").Checked)
+            Assert.True(p.Node("Mailbox - Administrator", "Inbox", "Projects").Checked)
+            p.Form.mnuUncheckAllChildren.PerformClick()
+            Assert.False(p.Node("Mailbox - Administrator", "Inbox", "Projects").Checked)
+            p.Form.mnuExpandAllChildren.PerformClick()
+            Assert.True(p.Node("Mailbox - Administrator", "Inbox").IsExpanded)
+            p.Form.mnuCollapseAllChildren.PerformClick()
+            Assert.False(p.Node("Mailbox - Administrator").IsExpanded)
+            p.Node("Mailbox - Administrator").Checked = True
+            p.Node("Mailbox - Carol Clark").Checked = True
+            p.Form.mnuClearChecked.PerformClick()
+            Assert.False(p.Form.trvMain.Nodes.Cast(Of TreeNode)().Any(Function(n) n.Checked))
+            p.SelectNode("Mailbox - Administrator", "Inbox")
+            p.Form.mnuGetFldrRights.PerformClick()
+            Assert.Contains("Sales Team=Author", Program.Rows(p.Form.lvwUserList))
+
+            p.ClickItem("grpMailbox", "btnSingleFolderM")
+            p.SelectNode("Mailbox - Carol Clark")
+            p.Form.mnuExpandAllChildrenSingle.PerformClick()
+            Assert.True(p.Node("Mailbox - Carol Clark", "Inbox").IsExpanded)
+            p.Form.mnuCollapseAllChildrenSingle.PerformClick()
+            Assert.False(p.Node("Mailbox - Carol Clark").IsExpanded)
+        End Using
+    End Sub
+
+    <Fact>
+    Public Sub Job15_HelpFileBesideProgramAndAboutShowsLicenceState()
+        Using p As New Program()
+            p.Form.mnuHelpFile.PerformClick()
+            Assert.Equal(Path.Combine(Program.AppDir, "EPM.htm"), p.Field("sChmFile"))
+            Assert.True(File.Exists(CStr(p.Field("sChmFile"))))
+            Dim shown As String() = Nothing
+            Dim about As frmAbout = Nothing
+            Program.Answer(Function(f) TypeOf f Is frmAbout,
+                           Sub(f)
+                               about = DirectCast(f, frmAbout)
+                               shown = {about.lblTitle.Text, about.lblVersion.Text, about.lblLicenseInfo.Text, about.lblState.Text}
+                               about.cmdOK.PerformClick()
+                           End Sub)
+            p.Form.mnuAbout.PerformClick()
+            Assert.Equal({My.Application.Info.Title, "Version " & My.Application.Info.Version.ToString(), "License Information", "TRIAL MODE"}, shown)
+            Assert.False(about.Visible)
+            Program.DisposeWithOwned(about)
+        End Using
+    End Sub
+
+    <Fact>
+    Public Sub Job16_ExitClosesTheWindowAndLogsOff()
+        Using p As New Program()
+            p.ClickItem("grpMailbox", "btnSingleFolderM")
+            Dim session = DirectCast(p.Field("mRDOSession"), Redemption.RDOSession)
+            Assert.True(session.Stores.Count > 0)
+            p.Form.mnuExit.PerformClick()
+            Assert.False(p.Form.Visible)
+            Assert.Throws(Of Runtime.InteropServices.COMException)(Function() session.Stores)
+        End Using
+    End Sub
+
+    <Fact>
+    Public Sub Job17_ErrorsGoToTheDailyLog()
+        Dim logs = Path.Combine(My.Computer.FileSystem.SpecialDirectories.CurrentUserApplicationData, "Logs")
+        Dim today = Path.Combine(logs, My.Application.Info.Title.ToLower() & "-" & Format(Date.Today, "MMddyyyy") & ".log")
+        File.Delete(today)
+        Using p As New Program("nobody")
+            p.ClickItem("grpMailbox", "btnSingleFolderM")
+        End Using
+        Dim text = File.ReadAllText(today)
+        Assert.Equal(1, text.Split({"Procedure Name: RDO_Session"}, StringSplitOptions.None).Length - 1)
+        Assert.Contains("Event Number: -2147221231", text)
+    End Sub
+
+    <Fact>
+    Public Sub Job18_KeyCodingRoundTripsAndStripsNulls()
+        Dim coding As New cEncryptDecrypt
+        Dim encrypted = coding.EncryptString128Bit("text to keep", "tester")
+        Assert.NotEqual("text to keep", encrypted)
+        Assert.Equal("text to keep", coding.DecryptString128Bit(encrypted, "tester"))
+        Assert.NotEqual("text to keep", coding.DecryptString128Bit(encrypted, "someone else"))
+        Assert.Equal("abc", coding.StripNullCharacters("a" & vbNullChar & "bc" & vbNullChar & vbNullChar))
+    End Sub
+
+    <Fact>
+    Public Sub Job19_GetPropIdGivesTagsNamedPropertiesOrNothing()
+        Assert.Equal(CDOConstants.CdoPR_SUBJECT, GetPropId("Subject"))
+        Assert.Equal("{0320060000000000C000000000000046}0x8110", GetPropId("ActualWork"))
+        Assert.Null(GetPropId("subject"))
+    End Sub
+
 End Class

@@ -15,6 +15,7 @@ Friend NotInheritable Class Program
     Private Const Flags As BindingFlags = BindingFlags.Instance Or BindingFlags.Public Or BindingFlags.NonPublic
 
     Private Shared ReadOnly Saved As New Dictionary(Of String, Object)
+    Private Shared ReadOnly Answers As New List(Of Timer)
     Public ReadOnly OrgFile As String
     Public ReadOnly Form As frmEPM
 
@@ -50,6 +51,10 @@ Friend NotInheritable Class Program
     End Sub
 
     Public Sub Dispose() Implements IDisposable.Dispose
+        For Each timer In Answers
+            timer.Dispose()
+        Next
+        Answers.Clear()
         If Not Form.IsDisposed Then Form.Close()
         DisposeWithOwned(Form)
         RestoreRegistry()
@@ -84,6 +89,7 @@ Friend NotInheritable Class Program
     ''' <summary>Answers the first modal form that <paramref name="found"/> picks, once it shows.</summary>
     Public Shared Sub Answer(ByVal found As Func(Of Form, Boolean), ByVal answer As Action(Of Form))
         Dim timer As New Timer With {.Interval = 50}
+        Answers.Add(timer)
         AddHandler timer.Tick, Sub()
                                    For Each open As Form In Application.OpenForms
                                        If open.Visible AndAlso found(open) Then

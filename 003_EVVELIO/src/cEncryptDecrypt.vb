@@ -129,7 +129,7 @@ Public Class cEncryptDecrypt
         strStringWithOutNulls = vstrStringWithNulls
 
         Do While intPosition > 0
-            intPosition = InStr(intPosition, vstrStringWithNulls, vbNullChar)
+            intPosition = InStr(intPosition, strStringWithOutNulls, vbNullChar)
 
             If intPosition > 0 Then
                 strStringWithOutNulls = Left$(strStringWithOutNulls, intPosition - 1) & Right$(strStringWithOutNulls, Len(strStringWithOutNulls) - intPosition)

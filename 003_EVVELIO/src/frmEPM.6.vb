@@ -319,8 +319,8 @@ ErrorHandler:
                             FldrAces(i).Rights = 1024
                             FldrAces(i).RightsText = "None"
                         Else
-                            ' Rights is not assigned on this path. It keeps whatever value the
-                            ' entry already held, and only the label becomes Custom.
+                            ' Rights 0 names no role, so Apply writes this entry flag by flag.
+                            FldrAces(i).Rights = 0
                             FldrAces(i).RightsText = "Custom"
                         End If
 

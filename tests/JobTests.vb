@@ -244,13 +244,17 @@ Public Class JobTests
             Assert.Contains("\\Mailbox - Carol Clark\Inbox\Projects", text)
 
             File.Delete(report)
-            Dim bob = p.Form.lvwUserListReport.Items(0)
-            For Each root As TreeNode In p.Form.trvMain.Nodes
-                p.Invoke("PrintReport", root, report, True, bob.Name, bob.Text)
-            Next
+            p.Node("Mailbox - Administrator", "Inbox").Checked = True
+            Program.Answer(Function(f) f.Text = "Save Folder Permissions File",
+                           Sub(f)
+                               f.Controls.OfType(Of ComboBox)().First(Function(c) c.Text = "MailboxFolderPermissions.TXT").Text = report
+                               f.Controls.OfType(Of Button)().First(Function(b) b.Text = "Save").PerformClick()
+                           End Sub)
+            p.Invoke("Generate_Report", CShort(1))
             text = File.ReadAllText(report)
             Assert.Contains("Bob Baker - \\Mailbox - Administrator\Inbox" & vbCrLf & vbTab & "Sales Team : Author", text)
             Assert.DoesNotContain("Alice Archer", text)
+            Assert.DoesNotContain("Calendar", text)
             File.Delete(report)
         End Using
     End Sub

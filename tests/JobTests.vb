@@ -176,10 +176,7 @@ Public Class JobTests
             Assert.Null(p.Rights("Mailbox[admin]", "Top of Information Store/Inbox", "bob"))
 
             p.Invoke("SaveChanges")
-            For Each expected In {"Default=1024", "alice=1147", "sales=1051", "bob=1024", "admin=2043"}
-                Dim user = expected.Split("="c)
-                Assert.Equal(CInt(user(1)), p.Rights("Mailbox[admin]", "Top of Information Store/Inbox", user(0)))
-            Next
+            p.AssertRights("Mailbox[admin]", "Top of Information Store/Inbox", "Default=1024", "alice=1147", "sales=1051", "bob=1024", "admin=2043")
             Assert.Contains("Administrator=Owner", Program.Rows(p.Form.lvwUserList))
         End Using
     End Sub
@@ -198,12 +195,9 @@ Public Class JobTests
             p.Node("Mailbox - Administrator", "Contacts").Checked = True
             p.Invoke("SaveChanges")
             For Each folder In {"Calendar", "Contacts"}
-                For Each expected In {"Default=1024", "alice=1025", "sales=1051", "bob=1025", "admin=2043"}
-                    Dim user = expected.Split("="c)
-                    Assert.Equal(CInt(user(1)), p.Rights("Mailbox[admin]", "Top of Information Store/" & folder, user(0)))
-                Next
+                p.AssertRights("Mailbox[admin]", "Top of Information Store/" & folder, "Default=1024", "alice=1025", "sales=1051", "bob=1025", "admin=2043")
             Next
-            Assert.Null(p.Rights("Mailbox[admin]", "Top of Information Store/Tasks", "bob"))
+            p.AssertRights("Mailbox[admin]", "Top of Information Store/Tasks", "bob=")
         End Using
     End Sub
 

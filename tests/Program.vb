@@ -184,6 +184,14 @@ Friend NotInheritable Class Program
         Pump(50)
     End Sub
 
+    ''' <summary>Asserts entries "user=rights" of a folder of the organization file; "user=" has none.</summary>
+    Public Sub AssertRights(ByVal root As String, ByVal folder As String, ParamArray entries() As String)
+        For Each entry In entries
+            Dim user = entry.Split("="c)
+            Assert.Equal(If(user(1) = "", Nothing, CType(CInt(user(1)), Integer?)), Rights(root, folder, user(0)))
+        Next
+    End Sub
+
     ''' <summary>
     ''' The rights of <paramref name="user"/> on a folder of the organization file, Nothing when it
     ''' has no entry; <paramref name="root"/> is "Mailbox[@alias]" or "PublicFolders".

@@ -99,10 +99,7 @@ Public Class RuleTests
                 Dim expected = If(operation.StartsWith("Add"), {"Default=1025", "bob=1027", "alice=1025", "sales=1051", "admin=2043"},
                                If(operation.StartsWith("Modify"), {"Default=1024", "bob=1025", "alice=", "sales=", "admin="},
                                   {"Default=1024", "bob=1025", "alice=1025", "sales=1051", "admin=2043"}))
-                For Each entry In expected
-                    Dim user = entry.Split("="c)
-                    Assert.Equal(If(user(1) = "", Nothing, CType(CInt(user(1)), Integer?)), p.Rights("Mailbox[admin]", Calendar, user(0)))
-                Next
+                p.AssertRights("Mailbox[admin]", Calendar, expected)
             End Using
         Next
     End Sub

@@ -68,7 +68,6 @@ Public Class JobTests
             Program.Answer(Function(f) TypeOf f Is frmLogin, Sub(f) DirectCast(f, frmLogin).cmdCancel.PerformClick())
             p.Form.mnuEnterActivation.PerformClick()
             Assert.False(Application.OpenForms.OfType(Of frmLogin)().Any(Function(f) f.Visible))
-            Program.DisposeWithOwned(login)
         End Using
     End Sub
 
@@ -80,7 +79,15 @@ Public Class JobTests
             Assert.Equal(1, p.Node("Mailbox - Administrator", "Calendar").ImageIndex)
             Assert.Equal("Projects", p.Node("Mailbox - Administrator", "Inbox", "Projects").Text)
             p.SelectNode("Mailbox - Administrator", "Inbox")
-            Assert.Equal({"Alice Archer=Reviewer", "Anonymous=None", "Default=None", "Sales Team=Author"}, Program.Rows(p.Form.lvwUserList).OrderBy(Function(r) r))
+            Dim rows = Program.Rows(p.Form.lvwUserList)
+            Assert.Equal({"Alice Archer=Reviewer", "Anonymous=None", "Default=None", "Sales Team=Author"}, rows.OrderBy(Function(r) r))
+            Dim entries = p.Aces()
+            For Each row In {"Sales Team=Author", "Alice Archer=Reviewer", "Anonymous=None", "Sales Team=Author"}
+                p.SelectUser(row.Split("="c)(0))
+                Assert.Equal(row.Split("="c)(1), p.Form.cmbRole.Text)
+            Next
+            Assert.Equal(rows, Program.Rows(p.Form.lvwUserList))
+            Assert.Equal(entries, p.Aces())
             p.SelectUser("Alice Archer")
             Assert.True(p.Form.chkReadItems.Checked)
             Assert.False(p.Form.chkCreateItems.Checked)
@@ -120,6 +127,7 @@ Public Class JobTests
     Public Sub Job07_FolderTypeShowsThatDefaultFolderOfEachMailbox()
         Using p As New Program()
             p.ClickItem("grpMailbox", "btnSingleFolderM")
+            Assert.True(p.Form.cboFolderType.Bottom <= p.Form.trvMain.Top)
             p.Form.cboFolderType.SelectedIndex = p.Form.cboFolderType.FindStringExact("Calendar")
             Program.Pump()
             Assert.Equal({"Mailbox - Administrator - Calendar", "Mailbox - Carol Clark - Calendar"}, p.Form.trvMain.Nodes.Cast(Of TreeNode)().Select(Function(n) n.Text))
@@ -154,7 +162,7 @@ Public Class JobTests
             Assert.Equal(1, Program.Rows(p.Form.lvwUserList).Count(Function(r) r.StartsWith("Alice Archer")))
             p.SelectUser("Bob Baker")
             p.Form.cmdRemove.PerformClick()
-            Assert.DoesNotContain("Bob Baker=None", Program.Rows(p.Form.lvwUserList))
+            Assert.Equal({"Alice Archer=Reviewer", "Anonymous=None", "Default=None", "Sales Team=Author"}, Program.Rows(p.Form.lvwUserList))
             Assert.DoesNotContain("Bob Baker", p.AceNames("FldrAces"))
         End Using
     End Sub
@@ -271,12 +279,14 @@ Public Class JobTests
             p.Node("Mailbox - Carol Clark").Checked = True
             p.Form.mnuClearChecked.PerformClick()
             Assert.False(p.Form.trvMain.Nodes.Cast(Of TreeNode)().Any(Function(n) n.Checked))
-            p.SelectNode("Mailbox - Administrator", "Inbox")
+            p.Node("Mailbox - Administrator").Expand()
+            p.RightClick(p.Node("Mailbox - Administrator", "Inbox"))
             p.Form.mnuGetFldrRights.PerformClick()
             Assert.Contains("Sales Team=Author", Program.Rows(p.Form.lvwUserList))
 
             p.ClickItem("grpMailbox", "btnSingleFolderM")
-            p.SelectNode("Mailbox - Carol Clark")
+            p.SelectNode("Mailbox - Administrator")
+            p.RightClick(p.Node("Mailbox - Carol Clark"))
             p.Form.mnuExpandAllChildrenSingle.PerformClick()
             Assert.True(p.Node("Mailbox - Carol Clark", "Inbox").IsExpanded)
             p.Form.mnuCollapseAllChildrenSingle.PerformClick()
@@ -300,8 +310,7 @@ Public Class JobTests
                            End Sub)
             p.Form.mnuAbout.PerformClick()
             Assert.Equal({My.Application.Info.Title, "Version " & My.Application.Info.Version.ToString(), "License Information", "TRIAL MODE"}, shown)
-            Assert.False(about.Visible)
-            Program.DisposeWithOwned(about)
+            Assert.True(about.IsDisposed)
         End Using
     End Sub
 
@@ -311,8 +320,22 @@ Public Class JobTests
             p.ClickItem("grpMailbox", "btnSingleFolderM")
             Dim session = DirectCast(p.Field("mRDOSession"), Redemption.RDOSession)
             Assert.True(session.Stores.Count > 0)
+            Dim message As Form = Nothing
+            Program.Answer(Function(f) TypeOf f Is frmLogin,
+                           Sub(f)
+                               Program.Answer(Function(m) m.GetType().Name = "MessageBoxForm",
+                                              Sub(m)
+                                                  message = m
+                                                  m.DialogResult = DialogResult.OK
+                                              End Sub)
+                               DirectCast(f, frmLogin).cmdOK.PerformClick()
+                               DirectCast(f, frmLogin).cmdCancel.PerformClick()
+                           End Sub)
+            p.Form.mnuEnterActivation.PerformClick()
             p.Form.mnuExit.PerformClick()
             Assert.False(p.Form.Visible)
+            ' Mono finalizes a form left owned after its owner, and the process then ends in an exception.
+            Assert.Null(message.Owner)
             Assert.Throws(Of Runtime.InteropServices.COMException)(Function() session.Stores)
         End Using
     End Sub

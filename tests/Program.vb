@@ -56,17 +56,9 @@ Friend NotInheritable Class Program
         Next
         Answers.Clear()
         If Not Form.IsDisposed Then Form.Close()
-        DisposeWithOwned(Form)
+        Form.Dispose()
         RestoreRegistry()
         File.Delete(OrgFile)
-    End Sub
-
-    ''' <summary>Disposes a form with the dialogs it owns, which the finalizer would otherwise reach after it.</summary>
-    Public Shared Sub DisposeWithOwned(ByVal form As Form)
-        For Each owned In form.OwnedForms
-            owned.Dispose()
-        Next
-        form.Dispose()
     End Sub
 
     ''' <summary>Lets the message loop run for a while.</summary>
@@ -177,10 +169,26 @@ Friend NotInheritable Class Program
         Return list.Items.Cast(Of ListViewItem)().Select(Function(i) i.Text & If(i.SubItems.Count > 1, "=" & i.SubItems(1).Text, "")).ToArray()
     End Function
 
+    ''' <summary>Clicks a row as Mono does: the focus moves, the old rows lose the selection, then the row gets it.</summary>
     Public Sub SelectUser(ByVal name As String)
         Dim item = Form.lvwUserList.Items.Cast(Of ListViewItem)().First(Function(i) i.Text = name)
         item.Focused = True
+        For Each selected In Form.lvwUserList.SelectedItems.Cast(Of ListViewItem)().ToArray()
+            selected.Selected = False
+        Next
         item.Selected = True
+        Pump(50)
+    End Sub
+
+    ''' <summary>Every entry of FldrAces as its fields but Rights, the number a click recomputes from the flags.</summary>
+    Public Function Aces() As String()
+        Return DirectCast(Field("FldrAces"), Array).Cast(Of Object)().Select(Function(a) String.Join(",", a.GetType().GetFields().Where(Function(f) f.Name <> "Rights").Select(Function(f) CStr(f.GetValue(a))))).ToArray()
+    End Function
+
+    ''' <summary>A right mouse button press on a node; Mono raises NodeMouseClick only after the menu ran.</summary>
+    Public Sub RightClick(ByVal node As TreeNode)
+        Dim args As New MouseEventArgs(MouseButtons.Right, 1, node.Bounds.X + 2, node.Bounds.Y + 2, 0)
+        GetType(Control).GetMethod("OnMouseDown", Flags).Invoke(Form.trvMain, {args})
         Pump(50)
     End Sub
 

@@ -277,6 +277,8 @@ ErrorHandler:
         'right mouse button
         '------------------------------------------------
         If e.Button = System.Windows.Forms.MouseButtons.Right Then
+            ' Mono raises NodeMouseClick only after the menu ran, so the clicked node is selected here.
+            If Not ht.Node Is Nothing Then trvMain.SelectedNode = ht.Node
             ' The context menu is chosen on mouse down so it is in place before the menu opens for
             ' this click. For the welcome button, or an unknown m_Btn, the previous menu is left
             ' as it was.
@@ -341,9 +343,9 @@ ErrorHandler:
 
         On Error GoTo ErrorHandler
 
-        ' Right clicks do not move the selection by themselves. Setting it here makes the context
-        ' menu handlers act on the clicked node. It also raises AfterSelect, which reloads users
-        ' in single-folder modes.
+        ' Right clicks do not move the selection by themselves. Setting it here (and in
+        ' trvMain_MouseDown, for Mono) makes the context menu handlers act on the clicked node. It
+        ' also raises AfterSelect, which reloads users in single-folder modes.
         trvMain.SelectedNode = e.Node
 
         On Error GoTo 0
@@ -590,12 +592,12 @@ ErrorHandler:
         ' the user's properties were loaded.
         bApplyStatus = bApply
         bListItemClick = True
-        If Not e.Item Is Nothing Then
-            ' ItemSelectionChanged also fires for the item losing selection. On a change this runs
-            ' for the old item first, then for the new one.
+        If Not e.Item Is Nothing And e.IsSelected Then
+            ' ItemSelectionChanged also fires for the item losing selection, after the focus has
+            ' moved to the new one. Only the item that becomes selected is loaded and written back.
             FillUserProps(e.Item.Name, e.Item.Text)
         End If
-        If bApplyStatus = False Then
+        If bApplyStatus = False And e.IsSelected Then
             ValueChanged(False)
         End If
 

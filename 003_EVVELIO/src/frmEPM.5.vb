@@ -175,8 +175,9 @@ ExitHandler:
 
 ExitCmdRemove:
 
-        ' Selecting the first remaining item keeps a focused item for the next remove or property
-        ' lookup.
+        ' Focusing and selecting the first remaining item keeps a focused item for the next remove
+        ' or property lookup.
+        If lvwUserList.Items.Count > 0 Then lvwUserList.Items(0).Focused = True
         If lvwUserList.Items.Count > 0 Then lvwUserList.Items(0).Selected = True
         lvwListViewItem = lvwUserList.FocusedItem
         ValueChanged(True)

@@ -169,6 +169,7 @@ D__Error:
 				My.Forms.frmAbout.LicenseInfo = lblDescription.Text
 
 				My.Forms.frmAbout.ShowDialog()
+				My.Forms.frmAbout.Dispose()
 
 			End If
 		End With
@@ -222,6 +223,8 @@ D__Error:
 				If Not frmX Is Nothing Then
 
 					My.Forms.frmLogin.ShowDialog()
+					' A closed dialog is disposed here, with the message boxes it owns, not by the finalizer.
+					My.Forms.frmLogin.Dispose()
 
 					' This runs only after the modal login dialog has closed.
 					tmrFormLoad.Enabled = True

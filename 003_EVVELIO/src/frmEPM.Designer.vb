@@ -419,10 +419,10 @@ Me.trvMain.HideSelection = False
 Me.trvMain.ImageIndex = 0
 Me.trvMain.ImageList = Me.imgFolderIcons
 Me.trvMain.Indent = 12
-Me.trvMain.Location = New System.Drawing.Point(2, 30)
+Me.trvMain.Location = New System.Drawing.Point(2, 58)
 Me.trvMain.Name = "trvMain"
 Me.trvMain.SelectedImageIndex = 0
-Me.trvMain.Size = New System.Drawing.Size(219, 393)
+Me.trvMain.Size = New System.Drawing.Size(219, 365)
 Me.trvMain.TabIndex = 22
 '
 'cboFolderType

@@ -19,6 +19,9 @@ Public Class JobTests
     <Fact>
     Public Sub Job02_SaveStoresMailboxAndServerForNextLogonAndStart()
         Using p As New Program("nobody")
+            p.ClickItem("grpMailbox", "btnSingleFolderM")
+            Assert.Empty(p.Form.trvMain.Nodes)
+            p.ClickItem("grpWelcome", "btnWelcome")
             p.Form.txtMailbox.Text = "carol"
             p.Form.cmdMailBoxSave.PerformClick()
             Assert.Equal("carol", My.Computer.Registry.GetValue(Program.RegPath, "Mailbox", Nothing))
@@ -126,11 +129,17 @@ Public Class JobTests
     <Fact>
     Public Sub Job07_FolderTypeShowsThatDefaultFolderOfEachMailbox()
         Using p As New Program()
+            Dim org = System.Xml.Linq.XDocument.Load(p.OrgFile)
+            org.Descendants("Mailbox").First(Function(m) CStr(m.Attribute("alias")) = "carol").Descendants("Folder").First(Function(f) CStr(f.Attribute("name")) = "Tasks").Remove()
+            org.Save(p.OrgFile)
             p.ClickItem("grpMailbox", "btnSingleFolderM")
             Assert.True(p.Form.cboFolderType.Bottom <= p.Form.trvMain.Top)
             p.Form.cboFolderType.SelectedIndex = p.Form.cboFolderType.FindStringExact("Calendar")
             Program.Pump()
             Assert.Equal({"Mailbox - Administrator - Calendar", "Mailbox - Carol Clark - Calendar"}, p.Form.trvMain.Nodes.Cast(Of TreeNode)().Select(Function(n) n.Text))
+            p.Form.cboFolderType.SelectedIndex = p.Form.cboFolderType.FindStringExact("Tasks")
+            Program.Pump()
+            Assert.Equal({"Mailbox - Administrator - Tasks"}, p.Form.trvMain.Nodes.Cast(Of TreeNode)().Select(Function(n) n.Text))
             p.Form.cboFolderType.SelectedIndex = 0
             Program.Pump()
             Assert.Equal("Mailbox - Administrator", p.Form.trvMain.Nodes(0).Text)
@@ -183,6 +192,9 @@ Public Class JobTests
             Assert.Equal(1025, p.Rights("Mailbox[admin]", "Top of Information Store/Inbox", "alice"))
             Assert.Null(p.Rights("Mailbox[admin]", "Top of Information Store/Inbox", "bob"))
 
+            ' Default off the list keeps its own rights.
+            p.SelectUser("Default")
+            p.Form.cmdRemove.PerformClick()
             p.Invoke("SaveChanges")
             p.AssertRights("Mailbox[admin]", "Top of Information Store/Inbox", "Default=1024", "alice=1147", "sales=1051", "bob=1024", "admin=2043")
             Assert.Contains("Administrator=Owner", Program.Rows(p.Form.lvwUserList))
@@ -201,11 +213,21 @@ Public Class JobTests
             p.Form.cmbRole.SelectedItem = "Reviewer"
             p.Node("Mailbox - Administrator", "Calendar").Checked = True
             p.Node("Mailbox - Administrator", "Contacts").Checked = True
+            p.Field("bPermission") = True
             p.Invoke("SaveChanges")
             For Each folder In {"Calendar", "Contacts"}
                 p.AssertRights("Mailbox[admin]", "Top of Information Store/" & folder, "Default=1024", "alice=1025", "sales=1051", "bob=1025", "admin=2043")
             Next
             p.AssertRights("Mailbox[admin]", "Top of Information Store/Tasks", "bob=")
+            Assert.True(CBool(p.Field("bPermission")))
+
+            p.ClickItem("grpPublic", "btnMultipleFoldersP")
+            p.SelectNode("Public Folders", "Company")
+            p.Form.mnuGetFldrRights.PerformClick()
+            p.Node("Public Folders", "HR Confidential").Checked = True
+            p.Field("bPermission") = True
+            p.Invoke("SaveChanges")
+            Assert.False(CBool(p.Field("bPermission")))
         End Using
     End Sub
 
@@ -277,8 +299,10 @@ Public Class JobTests
             Assert.False(p.Node("Mailbox - Administrator").IsExpanded)
             p.Node("Mailbox - Administrator").Checked = True
             p.Node("Mailbox - Carol Clark").Checked = True
+            p.Node("Mailbox - Administrator", "Inbox", "Projects").Checked = True
             p.Form.mnuClearChecked.PerformClick()
             Assert.False(p.Form.trvMain.Nodes.Cast(Of TreeNode)().Any(Function(n) n.Checked))
+            Assert.False(p.Node("Mailbox - Administrator", "Inbox", "Projects").Checked)
             p.Node("Mailbox - Administrator").Expand()
             p.RightClick(p.Node("Mailbox - Administrator", "Inbox"))
             p.Form.mnuGetFldrRights.PerformClick()
@@ -367,6 +391,8 @@ Public Class JobTests
     Public Sub Job19_GetPropIdGivesTagsNamedPropertiesOrNothing()
         Assert.Equal(CDOConstants.CdoPR_SUBJECT, GetPropId("Subject"))
         Assert.Equal("{0320060000000000C000000000000046}0x8110", GetPropId("ActualWork"))
+        Assert.Equal("{0320060000000000C000000000000046}0x8103", GetPropId("TeamTask"))
+        Assert.Equal("{0A20060000000000C000000000000046}0x8700", GetPropId("Type"))
         Assert.Null(GetPropId("subject"))
     End Sub
 

@@ -94,11 +94,16 @@ Public Class RuleTests
                 p.SelectUser("Bob Baker")
                 p.Form.cmbRole.SelectedItem = "Reviewer"
                 p.Form.cboOperation.SelectedIndex = p.Form.cboOperation.FindStringExact(operation)
+                If operation.StartsWith("Overwrite") Then
+                    ' Default off the list keeps its own rights: overwrite never deletes it.
+                    p.SelectUser("Default")
+                    p.Form.cmdRemove.PerformClick()
+                End If
                 p.Node("Mailbox - Administrator", "Calendar").Checked = True
                 p.Invoke("SaveChanges")
                 Dim expected = If(operation.StartsWith("Add"), {"Default=1025", "bob=1027", "alice=1025", "sales=1051", "admin=2043"},
                                If(operation.StartsWith("Modify"), {"Default=1024", "bob=1025", "alice=", "sales=", "admin="},
-                                  {"Default=1024", "bob=1025", "alice=1025", "sales=1051", "admin=2043"}))
+                                  {"Default=1025", "bob=1025", "alice=1025", "sales=1051", "admin=2043"}))
                 p.AssertRights("Mailbox[admin]", Calendar, expected)
             End Using
         Next
@@ -141,7 +146,8 @@ Public Class RuleTests
         errors.LogErrors(Program.AppDir, "Rules", 5, "first", "frmEPM", "One")
         errors.LogErrors(Program.AppDir, "Rules", 5, "first", "frmEPM", "One")
         errors.LogErrors(Program.AppDir, "Rules", 6, "second", "frmEPM", "Two")
-        Assert.Equal(2, File.ReadAllText(today).Split({"Event Description:"}, StringSplitOptions.None).Length - 1)
+        errors.LogErrors(Program.AppDir, "Rules", 8, "other", "frmEPM", "Two")
+        Assert.Equal(3, File.ReadAllText(today).Split({"Event Description:"}, StringSplitOptions.None).Length - 1)
         File.WriteAllText(today, New String("x"c, 1024000))
         errors.LogErrors(Program.AppDir, "Rules", 7, "third", "frmEPM", "Three")
         Assert.Equal(1024000, New FileInfo(today).Length)

@@ -2099,7 +2099,7 @@ Module CDOConstants
                 ' and "JobTitle" is the label that gives CdoPR_TITLE.
                 GetPropId = CdoPR_GENERATION
             Case "TeamTask"
-                GetPropId = "{" & CdoPropSetID7 & "}" & CdoTask_TeamTask
+                GetPropId = "{" & CdoPropSetID2 & "}" & CdoTask_TeamTask
             Case "TelexNumber"
                 GetPropId = CdoPR_TELEX_NUMBER
             Case "Title"
@@ -2111,7 +2111,7 @@ Module CDOConstants
             Case "TTYTDDTelephoneNumber"
                 GetPropId = CdoPR_TTYTDD_PHONE_NUMBER
             Case "Type"
-                GetPropId = "{" & CdoPropSetID2 & "}" & CdoJournal_Entry
+                GetPropId = "{" & CdoPropSetID7 & "}" & CdoJournal_Entry
             Case "User1"
                 GetPropId = "{" & CdoPropSetID3 & "}" & CdoContact_UserField1
             Case "User2"

@@ -21,7 +21,7 @@ Public Class cError
         Dim sLogPath As String
         Dim sLogFileFull As String
 
-        If String.Concat(CStr(Err.Number), Err.Description, strErrModule, strErrProcedure) =
+        If String.Concat(CStr(lngErrNumber), strErrDescription, strErrModule, strErrProcedure) =
            smErrorMsgPrevious And smAppPathPrevious = sAppPath Then
             'do nothing, we are in a loop
         Else
@@ -77,7 +77,7 @@ Public Class cError
                     My.Computer.FileSystem.WriteAllText(sLogFileFull, "+++++++++++++++++++++++++++++++++++++++++" & vbNewLine, True)
                 End If
             End If
-            smErrorMsgPrevious = String.Concat(CStr(Err.Number), Err.Description, strErrModule, strErrProcedure)
+            smErrorMsgPrevious = String.Concat(CStr(lngErrNumber), strErrDescription, strErrModule, strErrProcedure)
             smAppPathPrevious = sAppPath
         End If
         Exit Sub

@@ -72,15 +72,17 @@ Partial Friend Class frmEPM
                                     ' Default, Anonymous and the current user are never
                                     ' deleted. Entry IDs are compared with CompareEntryIDs
                                     ' because two IDs for the same object can differ as
-                                    ' strings.
-                                    If (rdoACLobj.Item(ACLIdx).Name <> "Default") And (rdoACLobj.Item(ACLIdx).Name <> "Anonymous") And RDO_Session.CompareEntryIDs(CStr(rdoACLobj.Item(ACLIdx).EntryID), CStr(RDO_Session.CurrentUser.EntryID)) = False Then
+                                    ' strings; Default and Anonymous have none, so they are
+                                    ' not compared (a failed compare would run the Delete).
+                                    If (rdoACLobj.Item(ACLIdx).Name <> "Default") AndAlso (rdoACLobj.Item(ACLIdx).Name <> "Anonymous") AndAlso RDO_Session.CompareEntryIDs(CStr(rdoACLobj.Item(ACLIdx).EntryID), CStr(RDO_Session.CurrentUser.EntryID)) = False Then
                                         rdoACLobj.Item(ACLIdx).Delete()
                                     End If
                                 Next ACLIdx
                                 ' If the current user is already listed, that entry's rights
-                                ' are forced to 2043 whatever was chosen for it.
+                                ' are forced to 2043 whatever was chosen for it. An entry
+                                ' without an entry ID (Default, Anonymous) is not compared.
                                 For i = 0 To UBound(FldrAces)
-                                    If RDO_Session.CompareEntryIDs(FldrAces(i).EntryId, CStr(RDO_Session.CurrentUser.EntryID)) = True Then
+                                    If FldrAces(i).EntryId <> "" AndAlso RDO_Session.CompareEntryIDs(FldrAces(i).EntryId, CStr(RDO_Session.CurrentUser.EntryID)) = True Then
                                         bFound = True
                                         FldrAces(i).Rights = 2043
                                         FldrAces(i).RightsText = "Owner"
@@ -122,7 +124,7 @@ Partial Friend Class frmEPM
                                     ' the user is not added a second time.
                                     For j = 1 To rdoACLobj.Count
                                         ' An entry without an entry ID can only be matched by
-                                        ' display name.
+                                        ' display name, and is never compared by ID.
                                         If FldrAces(i).EntryId = "" Then
                                             If rdoACLobj.Item(j).Name = FldrAces(i).UserName Then
                                                 rdoNewAce = rdoACLobj.Item(j)
@@ -130,7 +132,7 @@ Partial Friend Class frmEPM
                                                 Exit For
                                             End If
                                         Else
-                                            If RDO_Session.CompareEntryIDs(CStr(rdoACLobj.Item(j).EntryID), FldrAces(i).EntryId) = True Then
+                                            If CStr(rdoACLobj.Item(j).EntryID) <> "" AndAlso RDO_Session.CompareEntryIDs(CStr(rdoACLobj.Item(j).EntryID), FldrAces(i).EntryId) = True Then
                                                 rdoNewAce = rdoACLobj.Item(j)
                                                 bFound = True
                                                 Exit For
@@ -205,7 +207,7 @@ Partial Friend Class frmEPM
                                 For i = 0 To UBound(FldrAces)
                                     ' This is the same owner rule as overwrite: the current
                                     ' user's entry is forced to 2043.
-                                    If RDO_Session.CompareEntryIDs(FldrAces(i).EntryId, CStr(RDO_Session.CurrentUser.EntryID)) = True Then
+                                    If FldrAces(i).EntryId <> "" AndAlso RDO_Session.CompareEntryIDs(FldrAces(i).EntryId, CStr(RDO_Session.CurrentUser.EntryID)) = True Then
                                         bFound = True
                                         FldrAces(i).Rights = 2043
                                         FldrAces(i).RightsText = "Owner"
@@ -246,7 +248,7 @@ Partial Friend Class frmEPM
                                                 Exit For
                                             End If
                                         Else
-                                            If RDO_Session.CompareEntryIDs(CStr(rdoACLobj.Item(j).EntryID), FldrAces(i).EntryId) = True Then
+                                            If CStr(rdoACLobj.Item(j).EntryID) <> "" AndAlso RDO_Session.CompareEntryIDs(CStr(rdoACLobj.Item(j).EntryID), FldrAces(i).EntryId) = True Then
                                                 rdoNewAce = rdoACLobj.Item(j)
                                                 bFound = True
                                                 Exit For
@@ -319,7 +321,7 @@ Partial Friend Class frmEPM
                                 For i = 0 To UBound(FldrAces)
                                     ' The owner rule is applied here too, so a listed current
                                     ' user keeps rights 2043.
-                                    If RDO_Session.CompareEntryIDs(FldrAces(i).EntryId, CStr(RDO_Session.CurrentUser.EntryID)) = True Then
+                                    If FldrAces(i).EntryId <> "" AndAlso RDO_Session.CompareEntryIDs(FldrAces(i).EntryId, CStr(RDO_Session.CurrentUser.EntryID)) = True Then
                                         bFound = True
                                         FldrAces(i).Rights = 2043
                                         FldrAces(i).RightsText = "Owner"
@@ -359,7 +361,7 @@ Partial Friend Class frmEPM
                                                 Exit For
                                             End If
                                         Else
-                                            If RDO_Session.CompareEntryIDs(CStr(rdoACLobj.Item(j).EntryID), FldrAces(i).EntryId) = True Then
+                                            If CStr(rdoACLobj.Item(j).EntryID) <> "" AndAlso RDO_Session.CompareEntryIDs(CStr(rdoACLobj.Item(j).EntryID), FldrAces(i).EntryId) = True Then
                                                 rdoNewAce = rdoACLobj.Item(j)
                                                 bFound = True
                                                 Exit For
@@ -414,7 +416,7 @@ Partial Friend Class frmEPM
                                 For i = 0 To UBound(FldrAces)
                                     ' The current user's entry is forced to rights 2043 before
                                     ' anything is applied.
-                                    If RDO_Session.CompareEntryIDs(FldrAces(i).EntryId, CStr(RDO_Session.CurrentUser.EntryID)) = True Then
+                                    If FldrAces(i).EntryId <> "" AndAlso RDO_Session.CompareEntryIDs(FldrAces(i).EntryId, CStr(RDO_Session.CurrentUser.EntryID)) = True Then
                                         bFound = True
                                         FldrAces(i).Rights = 2043
                                         FldrAces(i).RightsText = "Owner"
@@ -454,7 +456,7 @@ Partial Friend Class frmEPM
                                                 Exit For
                                             End If
                                         Else
-                                            If RDO_Session.CompareEntryIDs(CStr(rdoACLobj.Item(j).EntryID), FldrAces(i).EntryId) = True Then
+                                            If CStr(rdoACLobj.Item(j).EntryID) <> "" AndAlso RDO_Session.CompareEntryIDs(CStr(rdoACLobj.Item(j).EntryID), FldrAces(i).EntryId) = True Then
                                                 rdoNewAce = rdoACLobj.Item(j)
                                                 bFound = True
                                                 Exit For
@@ -543,7 +545,9 @@ ERR_PROC:
             Case Else
                 LogError(Err.Number, Err.Description, "frmEPM", "UpdateFolderACE " & Err.Source)
         End Select
-        ' Processing continues after the failing statement instead of leaving the routine.
+        ' The failure is reported to cmdApply_Click, and processing continues after the failing
+        ' statement instead of leaving the routine.
+        bPermission = False
         Resume Next
     End Sub
 
@@ -589,8 +593,9 @@ ERR_PROC:
                                 For ACLIdx = 1 To rdoACLobj.Count
                                     ' An entry is deleted only when its ID matches the listed
                                     ' user and it is not the current user. This keeps the
-                                    ' folder's owner in place.
-                                    If RDO_Session.CompareEntryIDs(CStr(rdoACLobj.Item(ACLIdx).EntryID), FldrDeleteAces(i).EntryId) = True And RDO_Session.CompareEntryIDs(CStr(rdoACLobj.Item(ACLIdx).EntryID), CStr(RDO_Session.CurrentUser.EntryID)) = False Then
+                                    ' folder's owner in place. An entry without an entry ID
+                                    ' (Default, Anonymous) is not compared.
+                                    If CStr(rdoACLobj.Item(ACLIdx).EntryID) <> "" AndAlso RDO_Session.CompareEntryIDs(CStr(rdoACLobj.Item(ACLIdx).EntryID), FldrDeleteAces(i).EntryId) = True AndAlso RDO_Session.CompareEntryIDs(CStr(rdoACLobj.Item(ACLIdx).EntryID), CStr(RDO_Session.CurrentUser.EntryID)) = False Then
                                         rdoACLobj.Item(ACLIdx).Delete()
                                         ' Only the first match is deleted. Leaving the loop
                                         ' also avoids reading indexes that shifted after
@@ -622,8 +627,9 @@ ERR_PROC:
             Case Else
                 LogError(Err.Number, Err.Description, "frmEPM", "DeleteFolderACE " & Err.Source)
         End Select
-        ' This continues after the failing statement, so one failed Delete does not stop the
-        ' remaining entries or folders.
+        ' The failure is reported to cmdApply_Click. This continues after the failing statement,
+        ' so one failed Delete does not stop the remaining entries or folders.
+        bPermission = False
         Resume Next
     End Sub
 

@@ -68,8 +68,8 @@ Partial Friend Class frmEPM
             '   and log onto the mailbox and system
             If mRDOSession Is Nothing Then
                 mRDOSession = New Redemption.RDOSession
-                ' If the logon fails, the error is logged and the object is still kept and
-                ' returned, so later reads do not try the logon again.
+                ' If the logon fails, the error is logged and the object is dropped, so this
+                ' read returns Nothing and the next read tries the logon again.
                 mRDOSession.LogonExchangeMailbox(sMailbox, sServer)
             End If
 
@@ -81,10 +81,11 @@ PROC_EXIT:
 
 PROC_ERR:
             ' Every error is logged and skipped with Resume Next, so reading the property never
-            ' raises. If creating the object fails, it returns Nothing.
+            ' raises. If creating the object or the logon fails, it returns Nothing.
             Select Case Err.Number
                 Case Else
                     LogError(Err.Number, Err.Description, "EPM", "RDO_Session " & Err.Source)
+                    mRDOSession = Nothing
                     Resume Next
             End Select
 

@@ -566,10 +566,16 @@ ErrorHandler:
 
         On Error GoTo ErrorHandler
 
-        ' trvMain.Nodes holds only the root nodes, so their descendants keep their check state.
-        For Each objChildNode In trvMain.Nodes
+        ' trvMain.Nodes holds only the root nodes, so each node's children are queued behind it
+        ' and every loaded node is unchecked.
+        Dim colNodes As New Queue(Of TreeNode)(trvMain.Nodes.Cast(Of TreeNode)())
+        Do While colNodes.Count > 0
+            objChildNode = colNodes.Dequeue()
             objChildNode.Checked = False
-        Next
+            For Each objNode As TreeNode In objChildNode.Nodes
+                colNodes.Enqueue(objNode)
+            Next
+        Loop
 
         On Error GoTo 0
         Exit Sub

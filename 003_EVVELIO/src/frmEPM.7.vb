@@ -78,6 +78,9 @@ Partial Friend Class frmEPM
 									End If
 								End If
 							Case Else: ' A specific folder
+								' Cleared first, so a store without this folder adds no node rather than the
+								' previous store's folder under this store's name.
+								asFolder = Nothing
 								asFolder = asStore.GetDefaultFolder(mo.ItemKey)
 								'Add default folder to treeview
 								nodX = trvMain.Nodes.Add(asFolder.EntryID, asStore.Name & " - " & asFolder.Name, iDefaultFolderType, iDefaultFolderType)

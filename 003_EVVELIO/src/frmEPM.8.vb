@@ -81,8 +81,9 @@ Partial Friend Class frmEPM
 								End If
 							End If
 
-							' With no selected user, every entry in the ACL is printed.
-							If (SelectedUser = "") Or RDO_Session.CompareEntryIDs(SelectedUser, sEntryID) Then
+							' With no selected user, every entry in the ACL is printed. An entry without an
+							' entry ID (Default, Anonymous) is not compared.
+							If (SelectedUser = "") OrElse (sEntryID <> "" AndAlso RDO_Session.CompareEntryIDs(SelectedUser, sEntryID)) Then
 
 								If Not bPrintline Then
 									My.Computer.FileSystem.WriteAllText(ReportPath, "\\" & NodeX.FullPath & vbCrLf, True)

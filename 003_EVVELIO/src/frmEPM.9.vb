@@ -207,9 +207,10 @@ ErrHandler:
         If Not bFldrAceEmpty Then
             For idx = 0 To UBound(FldrAces)
                 ' With an empty EntryId, the entry is matched by user name only. Otherwise
-                ' CompareEntryIDs decides and the name is ignored. The first match wins. If
-                ' nothing matches, the controls keep their previous values.
-                If EntryId = "" Or RDO_Session.CompareEntryIDs(FldrAces(idx).EntryId, EntryId) Then
+                ' CompareEntryIDs decides and the name is ignored; entries without an entry ID
+                ' are not compared. The first match wins. If nothing matches, the controls keep
+                ' their previous values.
+                If EntryId = "" OrElse (FldrAces(idx).EntryId <> "" AndAlso RDO_Session.CompareEntryIDs(FldrAces(idx).EntryId, EntryId)) Then
                     If Not EntryId = "" Or FldrAces(idx).UserName = UserName Then
                         ' Default and Anonymous cannot be made folder contacts here. The contact
                         ' box is forced unchecked, and the properties button is disabled.
@@ -301,7 +302,7 @@ ErrHandler:
                                 ' and the loops below re-add the entries from FldrAces.
                                 For SectionAceCount = rdoSectionFoldersACL.Count To 1 Step -1
                                     ' delete all section folder ACE's except for default, anonymous and current user
-                                    If rdoSectionFoldersACL.Item(SectionAceCount).Name <> "Default" And rdoSectionFoldersACL.Item(SectionAceCount).Name <> "Anonymous" And Not RDO_Session.CompareEntryIDs(rdoSectionFoldersACL.Item(SectionAceCount).EntryID, RDO_Session.CurrentUser.EntryID) Then
+                                    If rdoSectionFoldersACL.Item(SectionAceCount).Name <> "Default" AndAlso rdoSectionFoldersACL.Item(SectionAceCount).Name <> "Anonymous" AndAlso Not RDO_Session.CompareEntryIDs(rdoSectionFoldersACL.Item(SectionAceCount).EntryID, RDO_Session.CurrentUser.EntryID) Then
                                         rdoSectionFoldersACL.Item(SectionAceCount).Delete()
                                     End If
                                 Next
@@ -309,8 +310,9 @@ ErrHandler:
                                 ' after the rewrite the account running the tool still holds owner
                                 ' rights on the folder.
                                 For AceIdx = 0 To UBound(FldrAces)
-                                    ' record current user for ace tests below
-                                    If RDO_Session.CompareEntryIDs(FldrAces(AceIdx).EntryId, RDO_Session.CurrentUser.EntryID) Then
+                                    ' record current user for ace tests below; an entry without an
+                                    ' entry ID (Default, Anonymous) is not compared
+                                    If FldrAces(AceIdx).EntryId <> "" AndAlso RDO_Session.CompareEntryIDs(FldrAces(AceIdx).EntryId, RDO_Session.CurrentUser.EntryID) Then
                                         AcePresent = True
                                         FldrAces(AceIdx).Rights = rdoAccessRights.ROLE_OWNER
                                         FldrAces(AceIdx).RightsText = "Owner"
@@ -350,7 +352,7 @@ ErrHandler:
                                                 Exit For
                                             End If
                                         Else
-                                            If RDO_Session.CompareEntryIDs(rdoSectionFoldersACL.Item(SectionIdx).EntryID, FldrAces(AceIdx).EntryId) Then
+                                            If rdoSectionFoldersACL.Item(SectionIdx).EntryID <> "" AndAlso RDO_Session.CompareEntryIDs(rdoSectionFoldersACL.Item(SectionIdx).EntryID, FldrAces(AceIdx).EntryId) Then
                                                 CDOSectionFolderACE = rdoSectionFoldersACL.Item(SectionIdx)
                                                 AceIsPresent = True
                                                 Exit For
@@ -460,7 +462,9 @@ ErrHandler:
                 LogError(Err.Number, Err.Description, "frmEPM", "SaveChanges " & Err.Source)
         End Select
         ' Resume Next lets the save continue with the next entry or folder after a failure. The
-        ' failure is logged, and that entry may be left unchanged or only partly written.
+        ' failure is logged and reported to cmdApply_Click, and that entry may be left unchanged
+        ' or only partly written.
+        bPermission = False
         Resume Next
 
     End Sub

@@ -17,6 +17,7 @@ namespace Redemption
         internal const int NotFound = unchecked((int)0x8004010F);
         internal const int AccessDenied = unchecked((int)0x80070005);
         internal const int LogonFailed = unchecked((int)0x80040111);
+        internal const int UnknownEntryID = unchecked((int)0x80040201);
 
         private readonly string path;
         private readonly XDocument doc;

@@ -74,12 +74,12 @@ namespace Redemption
             return MailboxStore(UserAlias).GetDefaultFolder(FolderType);
         }
 
-        /// <summary>True when both IDs name the same object; an empty or missing ID matches nothing.</summary>
+        /// <summary>True when both IDs name the same object; an empty or missing ID, which names no provider, fails as in MAPI.</summary>
         public bool CompareEntryIDs(string EntryID1, string EntryID2)
         {
             Check();
             if (string.IsNullOrEmpty(EntryID1) || string.IsNullOrEmpty(EntryID2))
-                return false;
+                throw Organization.Error(Organization.UnknownEntryID, "An empty entry ID cannot be compared.");
             return Organization.Same(EntryID1, EntryID2);
         }
 

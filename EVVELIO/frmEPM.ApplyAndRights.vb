@@ -244,7 +244,7 @@ ErrorHandler:
                             chkReadItems.CheckState = System.Windows.Forms.CheckState.Checked) Then
                             ' The role value and its label are stored together, and the label is
                             ' what the list and the role box show.
-                            FldrAces(i).Rights = 2043
+                            FldrAces(i).Rights = Redemption.rdoAccessRights.ROLE_OWNER
                             FldrAces(i).RightsText = "Owner"
                         ElseIf (chkCreateItems.CheckState = System.Windows.Forms.CheckState.Checked And _
                             chkCreateSubFolders.CheckState = System.Windows.Forms.CheckState.Checked And _
@@ -253,7 +253,7 @@ ErrorHandler:
                             chkFolderOwner.CheckState = System.Windows.Forms.CheckState.Unchecked And _
                             chkFolderVisible.CheckState = System.Windows.Forms.CheckState.Checked And _
                             chkReadItems.CheckState = System.Windows.Forms.CheckState.Checked) Then
-                            FldrAces(i).Rights = 1275
+                            FldrAces(i).Rights = Redemption.rdoAccessRights.ROLE_PUBLISH_EDITOR
                             FldrAces(i).RightsText = "Publishing Editor"
                         ElseIf (chkCreateItems.CheckState = System.Windows.Forms.CheckState.Checked And _
                             chkCreateSubFolders.CheckState = System.Windows.Forms.CheckState.Unchecked And _
@@ -262,7 +262,7 @@ ErrorHandler:
                             chkFolderOwner.CheckState = System.Windows.Forms.CheckState.Unchecked And _
                             chkFolderVisible.CheckState = System.Windows.Forms.CheckState.Checked And _
                             chkReadItems.CheckState = System.Windows.Forms.CheckState.Checked) Then
-                            FldrAces(i).Rights = 1147
+                            FldrAces(i).Rights = Redemption.rdoAccessRights.ROLE_EDITOR
                             FldrAces(i).RightsText = "Editor"
                         ElseIf (chkCreateItems.CheckState = System.Windows.Forms.CheckState.Checked And _
                           chkCreateSubFolders.CheckState = System.Windows.Forms.CheckState.Checked And _
@@ -271,7 +271,7 @@ ErrorHandler:
                           chkFolderOwner.CheckState = System.Windows.Forms.CheckState.Unchecked And _
                           chkFolderVisible.CheckState = System.Windows.Forms.CheckState.Checked And _
                           chkReadItems.CheckState = System.Windows.Forms.CheckState.Checked) Then
-                            FldrAces(i).Rights = 1179
+                            FldrAces(i).Rights = Redemption.rdoAccessRights.ROLE_PUBLISH_AUTHOR
                             FldrAces(i).RightsText = "Publishing Author"
                         ElseIf (chkCreateItems.CheckState = System.Windows.Forms.CheckState.Checked And _
                           chkCreateSubFolders.CheckState = System.Windows.Forms.CheckState.Unchecked And _
@@ -280,7 +280,7 @@ ErrorHandler:
                           chkFolderOwner.CheckState = System.Windows.Forms.CheckState.Unchecked And _
                           chkFolderVisible.CheckState = System.Windows.Forms.CheckState.Checked And _
                           chkReadItems.CheckState = System.Windows.Forms.CheckState.Checked) Then
-                            FldrAces(i).Rights = 1051
+                            FldrAces(i).Rights = Redemption.rdoAccessRights.ROLE_AUTHOR
                             FldrAces(i).RightsText = "Author"
                         ElseIf (chkCreateItems.CheckState = System.Windows.Forms.CheckState.Checked And _
                           chkCreateSubFolders.CheckState = System.Windows.Forms.CheckState.Unchecked And _
@@ -289,7 +289,7 @@ ErrorHandler:
                           chkFolderOwner.CheckState = System.Windows.Forms.CheckState.Unchecked And _
                           chkFolderVisible.CheckState = System.Windows.Forms.CheckState.Checked And _
                           chkReadItems.CheckState = System.Windows.Forms.CheckState.Checked) Then
-                            FldrAces(i).Rights = 1043
+                            FldrAces(i).Rights = Redemption.rdoAccessRights.ROLE_NONEDITING_AUTHOR
                             FldrAces(i).RightsText = "Nonediting Author"
                         ElseIf (chkCreateItems.CheckState = System.Windows.Forms.CheckState.Unchecked And chkCreateSubFolders.CheckState = System.Windows.Forms.CheckState.Unchecked And _
                          rdbDeleteNone.Checked = True And rdbEditNone.Checked = True And _
@@ -297,7 +297,7 @@ ErrorHandler:
                          chkFolderOwner.CheckState = System.Windows.Forms.CheckState.Unchecked And _
                          chkFolderVisible.CheckState = System.Windows.Forms.CheckState.Checked And _
                          chkReadItems.CheckState = System.Windows.Forms.CheckState.Checked) Then
-                            FldrAces(i).Rights = 1025
+                            FldrAces(i).Rights = Redemption.rdoAccessRights.ROLE_REVIEWER
                             FldrAces(i).RightsText = "Reviewer"
                         ElseIf (chkCreateItems.CheckState = System.Windows.Forms.CheckState.Checked And chkCreateSubFolders.CheckState = System.Windows.Forms.CheckState.Unchecked And _
                          rdbDeleteNone.Checked = True And rdbEditNone.Checked = True And _
@@ -306,7 +306,7 @@ ErrorHandler:
                          chkFolderVisible.CheckState = System.Windows.Forms.CheckState.Checked And _
                          chkReadItems.CheckState = System.Windows.Forms.CheckState.Unchecked) Then
                             ' Contributor is the only role that grants create without read.
-                            FldrAces(i).Rights = 1026
+                            FldrAces(i).Rights = Redemption.rdoAccessRights.ROLE_CONTRIBUTOR
                             FldrAces(i).RightsText = "Contributor"
                         ElseIf (chkCreateItems.CheckState = System.Windows.Forms.CheckState.Unchecked And chkCreateSubFolders.CheckState = System.Windows.Forms.CheckState.Unchecked And _
                          rdbDeleteNone.Checked = True And rdbEditNone.Checked = True And _
@@ -316,7 +316,7 @@ ErrorHandler:
                          chkReadItems.CheckState = System.Windows.Forms.CheckState.Unchecked) Then
                             ' Folder visibility is ignored for None, but only Checked or Unchecked
                             ' pass. Indeterminate still ends up as Custom.
-                            FldrAces(i).Rights = 1024
+                            FldrAces(i).Rights = Redemption.rdoAccessRights.ROLE_NONE
                             FldrAces(i).RightsText = "None"
                         Else
                             ' Rights 0 names no role, so Apply writes this entry flag by flag.

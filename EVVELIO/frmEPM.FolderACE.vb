@@ -9,7 +9,7 @@ Partial Friend Class frmEPM
     ''' <summary>
     ''' Applies FldrAces to this node's folder if the node is ticked, then recurses into every
     ''' child, ticked or not. The operation comes from cboOperation. Whatever the operation, the
-    ''' current user ends up in FldrAces with rights 2043, labelled "Owner".
+    ''' current user ends up in FldrAces with ROLE_OWNER, labelled "Owner".
     ''' </summary>
     Private Sub UpdateFolderACE(ByRef Nodex As System.Windows.Forms.TreeNode)
         ' Every error is logged and execution resumes at the next statement. One failing call
@@ -79,12 +79,12 @@ Partial Friend Class frmEPM
                                     End If
                                 Next ACLIdx
                                 ' If the current user is already listed, that entry's rights
-                                ' are forced to 2043 whatever was chosen for it. An entry
+                                ' are forced to ROLE_OWNER whatever was chosen for it. An entry
                                 ' without an entry ID (Default, Anonymous) is not compared.
                                 For i = 0 To UBound(FldrAces)
                                     If FldrAces(i).EntryId <> "" AndAlso RDO_Session.CompareEntryIDs(FldrAces(i).EntryId, CStr(RDO_Session.CurrentUser.EntryID)) = True Then
                                         bFound = True
-                                        FldrAces(i).Rights = 2043
+                                        FldrAces(i).Rights = rdoAccessRights.ROLE_OWNER
                                         FldrAces(i).RightsText = "Owner"
                                         Exit For
                                     End If
@@ -111,7 +111,7 @@ Partial Friend Class frmEPM
                                     ' from the reset or the new last index.
                                     FldrAces(lUBC).EntryId = CStr(RDO_Session.CurrentUser.EntryID)
                                     FldrAces(lUBC).UserName = RDO_Session.CurrentUser.Name
-                                    FldrAces(lUBC).Rights = 2043
+                                    FldrAces(lUBC).Rights = rdoAccessRights.ROLE_OWNER
                                     FldrAces(lUBC).RightsText = "Owner"
                                 End If
                                 'add back the aces from new properties'
@@ -162,24 +162,24 @@ Partial Friend Class frmEPM
                                         ' Any other value is treated as custom and applied
                                         ' flag by flag from the stored booleans.
                                         Select Case ACLRights
-                                            Case 2043
-                                                rdoNewAce.Rights = CType(2043, rdoAccessRights)
-                                            Case 1275
-                                                rdoNewAce.Rights = CType(1275, rdoAccessRights)
-                                            Case 1147
-                                                rdoNewAce.Rights = CType(1147, rdoAccessRights)
-                                            Case 1179
-                                                rdoNewAce.Rights = CType(1179, rdoAccessRights)
-                                            Case 1051
-                                                rdoNewAce.Rights = CType(1051, rdoAccessRights)
-                                            Case 1043
-                                                rdoNewAce.Rights = CType(1043, rdoAccessRights)
-                                            Case 1025
-                                                rdoNewAce.Rights = CType(1025, rdoAccessRights)
-                                            Case 1026
-                                                rdoNewAce.Rights = CType(1026, rdoAccessRights)
-                                            Case 1024
-                                                rdoNewAce.Rights = CType(1024, rdoAccessRights)
+                                            Case rdoAccessRights.ROLE_OWNER
+                                                rdoNewAce.Rights = rdoAccessRights.ROLE_OWNER
+                                            Case rdoAccessRights.ROLE_PUBLISH_EDITOR
+                                                rdoNewAce.Rights = rdoAccessRights.ROLE_PUBLISH_EDITOR
+                                            Case rdoAccessRights.ROLE_EDITOR
+                                                rdoNewAce.Rights = rdoAccessRights.ROLE_EDITOR
+                                            Case rdoAccessRights.ROLE_PUBLISH_AUTHOR
+                                                rdoNewAce.Rights = rdoAccessRights.ROLE_PUBLISH_AUTHOR
+                                            Case rdoAccessRights.ROLE_AUTHOR
+                                                rdoNewAce.Rights = rdoAccessRights.ROLE_AUTHOR
+                                            Case rdoAccessRights.ROLE_NONEDITING_AUTHOR
+                                                rdoNewAce.Rights = rdoAccessRights.ROLE_NONEDITING_AUTHOR
+                                            Case rdoAccessRights.ROLE_REVIEWER
+                                                rdoNewAce.Rights = rdoAccessRights.ROLE_REVIEWER
+                                            Case rdoAccessRights.ROLE_CONTRIBUTOR
+                                                rdoNewAce.Rights = rdoAccessRights.ROLE_CONTRIBUTOR
+                                            Case rdoAccessRights.ROLE_NONE
+                                                rdoNewAce.Rights = rdoAccessRights.ROLE_NONE
                                             ' The Rights value itself is not written for a
                                             ' custom set, only the individual flags.
                                             Case Else
@@ -206,10 +206,10 @@ Partial Friend Class frmEPM
                                 bFound = False
                                 For i = 0 To UBound(FldrAces)
                                     ' This is the same owner rule as overwrite: the current
-                                    ' user's entry is forced to 2043.
+                                    ' user's entry is forced to ROLE_OWNER.
                                     If FldrAces(i).EntryId <> "" AndAlso RDO_Session.CompareEntryIDs(FldrAces(i).EntryId, CStr(RDO_Session.CurrentUser.EntryID)) = True Then
                                         bFound = True
-                                        FldrAces(i).Rights = 2043
+                                        FldrAces(i).Rights = rdoAccessRights.ROLE_OWNER
                                         FldrAces(i).RightsText = "Owner"
                                         Exit For
                                     End If
@@ -230,7 +230,7 @@ Partial Friend Class frmEPM
                                     End If
                                     FldrAces(lUBC).EntryId = CStr(RDO_Session.CurrentUser.EntryID)
                                     FldrAces(lUBC).UserName = RDO_Session.CurrentUser.Name
-                                    FldrAces(lUBC).Rights = 2043
+                                    FldrAces(lUBC).Rights = rdoAccessRights.ROLE_OWNER
                                     FldrAces(lUBC).RightsText = "Owner"
                                 End If
                                 'add back the aces from new properties'
@@ -275,24 +275,24 @@ Partial Friend Class frmEPM
                                             ' the nine listed values are written as Rights, and
                                             ' any other value is set flag by flag.
                                             Select Case ACLRights
-                                                Case 2043
-                                                    rdoNewAce.Rights = CType(2043, rdoAccessRights)
-                                                Case 1275
-                                                    rdoNewAce.Rights = CType(1275, rdoAccessRights)
-                                                Case 1147
-                                                    rdoNewAce.Rights = CType(1147, rdoAccessRights)
-                                                Case 1179
-                                                    rdoNewAce.Rights = CType(1179, rdoAccessRights)
-                                                Case 1051
-                                                    rdoNewAce.Rights = CType(1051, rdoAccessRights)
-                                                Case 1043
-                                                    rdoNewAce.Rights = CType(1043, rdoAccessRights)
-                                                Case 1025
-                                                    rdoNewAce.Rights = CType(1025, rdoAccessRights)
-                                                Case 1026
-                                                    rdoNewAce.Rights = CType(1026, rdoAccessRights)
-                                                Case 1024
-                                                    rdoNewAce.Rights = CType(1024, rdoAccessRights)
+                                                Case rdoAccessRights.ROLE_OWNER
+                                                    rdoNewAce.Rights = rdoAccessRights.ROLE_OWNER
+                                                Case rdoAccessRights.ROLE_PUBLISH_EDITOR
+                                                    rdoNewAce.Rights = rdoAccessRights.ROLE_PUBLISH_EDITOR
+                                                Case rdoAccessRights.ROLE_EDITOR
+                                                    rdoNewAce.Rights = rdoAccessRights.ROLE_EDITOR
+                                                Case rdoAccessRights.ROLE_PUBLISH_AUTHOR
+                                                    rdoNewAce.Rights = rdoAccessRights.ROLE_PUBLISH_AUTHOR
+                                                Case rdoAccessRights.ROLE_AUTHOR
+                                                    rdoNewAce.Rights = rdoAccessRights.ROLE_AUTHOR
+                                                Case rdoAccessRights.ROLE_NONEDITING_AUTHOR
+                                                    rdoNewAce.Rights = rdoAccessRights.ROLE_NONEDITING_AUTHOR
+                                                Case rdoAccessRights.ROLE_REVIEWER
+                                                    rdoNewAce.Rights = rdoAccessRights.ROLE_REVIEWER
+                                                Case rdoAccessRights.ROLE_CONTRIBUTOR
+                                                    rdoNewAce.Rights = rdoAccessRights.ROLE_CONTRIBUTOR
+                                                Case rdoAccessRights.ROLE_NONE
+                                                    rdoNewAce.Rights = rdoAccessRights.ROLE_NONE
                                                 Case Else
                                                     'set custom permissions
                                                     rdoNewAce.CanCreateItems = FldrAces(i).CanCreateItems
@@ -320,10 +320,10 @@ Partial Friend Class frmEPM
                                 bFound = False
                                 For i = 0 To UBound(FldrAces)
                                     ' The owner rule is applied here too, so a listed current
-                                    ' user keeps rights 2043.
+                                    ' user keeps ROLE_OWNER.
                                     If FldrAces(i).EntryId <> "" AndAlso RDO_Session.CompareEntryIDs(FldrAces(i).EntryId, CStr(RDO_Session.CurrentUser.EntryID)) = True Then
                                         bFound = True
-                                        FldrAces(i).Rights = 2043
+                                        FldrAces(i).Rights = rdoAccessRights.ROLE_OWNER
                                         FldrAces(i).RightsText = "Owner"
                                         Exit For
                                     End If
@@ -343,7 +343,7 @@ Partial Friend Class frmEPM
                                     End If
                                     FldrAces(lUBC).EntryId = CStr(RDO_Session.CurrentUser.EntryID)
                                     FldrAces(lUBC).UserName = RDO_Session.CurrentUser.Name
-                                    FldrAces(lUBC).Rights = 2043
+                                    FldrAces(lUBC).Rights = rdoAccessRights.ROLE_OWNER
                                     FldrAces(lUBC).RightsText = "Owner"
                                 End If
                                 'add back the aces from new properties'
@@ -375,24 +375,24 @@ Partial Friend Class frmEPM
                                         ' flag by flag.
                                         ACLRights = CInt(FldrAces(i).Rights)
                                         Select Case ACLRights
-                                            Case 2043
-                                                rdoNewAce.Rights = CType(2043, rdoAccessRights)
-                                            Case 1275
-                                                rdoNewAce.Rights = CType(1275, rdoAccessRights)
-                                            Case 1147
-                                                rdoNewAce.Rights = CType(1147, rdoAccessRights)
-                                            Case 1179
-                                                rdoNewAce.Rights = CType(1179, rdoAccessRights)
-                                            Case 1051
-                                                rdoNewAce.Rights = CType(1051, rdoAccessRights)
-                                            Case 1043
-                                                rdoNewAce.Rights = CType(1043, rdoAccessRights)
-                                            Case 1025
-                                                rdoNewAce.Rights = CType(1025, rdoAccessRights)
-                                            Case 1026
-                                                rdoNewAce.Rights = CType(1026, rdoAccessRights)
-                                            Case 1024
-                                                rdoNewAce.Rights = CType(1024, rdoAccessRights)
+                                            Case rdoAccessRights.ROLE_OWNER
+                                                rdoNewAce.Rights = rdoAccessRights.ROLE_OWNER
+                                            Case rdoAccessRights.ROLE_PUBLISH_EDITOR
+                                                rdoNewAce.Rights = rdoAccessRights.ROLE_PUBLISH_EDITOR
+                                            Case rdoAccessRights.ROLE_EDITOR
+                                                rdoNewAce.Rights = rdoAccessRights.ROLE_EDITOR
+                                            Case rdoAccessRights.ROLE_PUBLISH_AUTHOR
+                                                rdoNewAce.Rights = rdoAccessRights.ROLE_PUBLISH_AUTHOR
+                                            Case rdoAccessRights.ROLE_AUTHOR
+                                                rdoNewAce.Rights = rdoAccessRights.ROLE_AUTHOR
+                                            Case rdoAccessRights.ROLE_NONEDITING_AUTHOR
+                                                rdoNewAce.Rights = rdoAccessRights.ROLE_NONEDITING_AUTHOR
+                                            Case rdoAccessRights.ROLE_REVIEWER
+                                                rdoNewAce.Rights = rdoAccessRights.ROLE_REVIEWER
+                                            Case rdoAccessRights.ROLE_CONTRIBUTOR
+                                                rdoNewAce.Rights = rdoAccessRights.ROLE_CONTRIBUTOR
+                                            Case rdoAccessRights.ROLE_NONE
+                                                rdoNewAce.Rights = rdoAccessRights.ROLE_NONE
                                             Case Else
                                                 'set custom permissions
                                                 rdoNewAce.CanCreateItems = FldrAces(i).CanCreateItems
@@ -414,11 +414,11 @@ Partial Friend Class frmEPM
                             Case 0  'default operation
                                 bFound = False
                                 For i = 0 To UBound(FldrAces)
-                                    ' The current user's entry is forced to rights 2043 before
+                                    ' The current user's entry is forced to ROLE_OWNER before
                                     ' anything is applied.
                                     If FldrAces(i).EntryId <> "" AndAlso RDO_Session.CompareEntryIDs(FldrAces(i).EntryId, CStr(RDO_Session.CurrentUser.EntryID)) = True Then
                                         bFound = True
-                                        FldrAces(i).Rights = 2043
+                                        FldrAces(i).Rights = rdoAccessRights.ROLE_OWNER
                                         FldrAces(i).RightsText = "Owner"
                                         Exit For
                                     End If
@@ -439,7 +439,7 @@ Partial Friend Class frmEPM
                                     End If
                                     FldrAces(lUBC).EntryId = CStr(RDO_Session.CurrentUser.EntryID)
                                     FldrAces(lUBC).UserName = RDO_Session.CurrentUser.Name
-                                    FldrAces(lUBC).Rights = 2043
+                                    FldrAces(lUBC).Rights = rdoAccessRights.ROLE_OWNER
                                     FldrAces(lUBC).RightsText = "Owner"
                                 End If
                                 'add back the aces from new properties'
@@ -483,24 +483,24 @@ Partial Friend Class frmEPM
                                         ' The nine listed values are written as Rights. Any
                                         ' other value is applied flag by flag.
                                         Select Case ACLRights
-                                            Case 2043
-                                                rdoNewAce.Rights = CType(2043, rdoAccessRights)
-                                            Case 1275
-                                                rdoNewAce.Rights = CType(1275, rdoAccessRights)
-                                            Case 1147
-                                                rdoNewAce.Rights = CType(1147, rdoAccessRights)
-                                            Case 1179
-                                                rdoNewAce.Rights = CType(1179, rdoAccessRights)
-                                            Case 1051
-                                                rdoNewAce.Rights = CType(1051, rdoAccessRights)
-                                            Case 1043
-                                                rdoNewAce.Rights = CType(1043, rdoAccessRights)
-                                            Case 1025
-                                                rdoNewAce.Rights = CType(1025, rdoAccessRights)
-                                            Case 1026
-                                                rdoNewAce.Rights = CType(1026, rdoAccessRights)
-                                            Case 1024
-                                                rdoNewAce.Rights = CType(1024, rdoAccessRights)
+                                            Case rdoAccessRights.ROLE_OWNER
+                                                rdoNewAce.Rights = rdoAccessRights.ROLE_OWNER
+                                            Case rdoAccessRights.ROLE_PUBLISH_EDITOR
+                                                rdoNewAce.Rights = rdoAccessRights.ROLE_PUBLISH_EDITOR
+                                            Case rdoAccessRights.ROLE_EDITOR
+                                                rdoNewAce.Rights = rdoAccessRights.ROLE_EDITOR
+                                            Case rdoAccessRights.ROLE_PUBLISH_AUTHOR
+                                                rdoNewAce.Rights = rdoAccessRights.ROLE_PUBLISH_AUTHOR
+                                            Case rdoAccessRights.ROLE_AUTHOR
+                                                rdoNewAce.Rights = rdoAccessRights.ROLE_AUTHOR
+                                            Case rdoAccessRights.ROLE_NONEDITING_AUTHOR
+                                                rdoNewAce.Rights = rdoAccessRights.ROLE_NONEDITING_AUTHOR
+                                            Case rdoAccessRights.ROLE_REVIEWER
+                                                rdoNewAce.Rights = rdoAccessRights.ROLE_REVIEWER
+                                            Case rdoAccessRights.ROLE_CONTRIBUTOR
+                                                rdoNewAce.Rights = rdoAccessRights.ROLE_CONTRIBUTOR
+                                            Case rdoAccessRights.ROLE_NONE
+                                                rdoNewAce.Rights = rdoAccessRights.ROLE_NONE
                                             Case Else
                                                 'set custom permissions
                                                 rdoNewAce.CanCreateItems = FldrAces(i).CanCreateItems

@@ -43,9 +43,9 @@ Partial Friend Class frmEPM
 			iDefaultFolderType = 12
 			Select Case m_Btn
 				Case "btnSingleFolderM", "btnMultipleFoldersM", "btnDeleteM", "btnReportsM"
-					' Mailbox buttons (suffix M) list only kind 3 or 4 stores; public buttons
-					' (suffix P) list only kind 5.
-					If (asStore.StoreKind = 4) Or (asStore.StoreKind = 3) Then
+					' Mailbox buttons (suffix M) list only primary and delegate mailbox
+					' stores; public buttons (suffix P) list only the public folder store.
+					If (asStore.StoreKind = Redemption.TxStoreKind.skDelegateExchangeMailbox) Or (asStore.StoreKind = Redemption.TxStoreKind.skPrimaryExchangeMailbox) Then
 						mo = cboFolderType.SelectedItem
 						Select Case mo.ItemKey
 							' ItemKey 0 shows the whole mailbox; any other key is passed to
@@ -92,7 +92,7 @@ Partial Friend Class frmEPM
 						End Select
 					End If
 				Case "btnSingleFolderP", "btnMultipleFoldersP", "btnDeleteP", "btnReportsP", "btnSystemFoldersP"
-					If asStore.StoreKind = 5 Then
+					If asStore.StoreKind = Redemption.TxStoreKind.skPublicFolders Then
 						'Add mailbox to treeview
 						nodX = trvMain.Nodes.Add(asStore.RootFolder.EntryID, asStore.Name, iDefaultFolderType, iDefaultFolderType)
 						If nodX Is Nothing = False Then
@@ -158,7 +158,7 @@ ErrorHandler:
 
         'For each valid store, add it to the treeview
         For Each asStore In RDO_Session.Stores
-            If asStore.StoreKind = 5 Then
+            If asStore.StoreKind = Redemption.TxStoreKind.skPublicFolders Then
                 'Add mailbox to treeview
                 For Each asFolder In asStore.RootFolder.Folders
                     If asFolder.Name = "NON_IPM_SUBTREE" Then
@@ -210,7 +210,7 @@ ErrorHandler:
         Dim node As TreeNode
         Dim iImageType As Short
         Dim objNextLevel As TreeNode
-        bHasSubfolders = rdoParentFolder.Fields(&H360A000B) 'PR_SUBFOLDERS
+        bHasSubfolders = rdoParentFolder.Fields(CdoPR_SUBFOLDERS)
         If bHasSubfolders = True Then
             ' Children are loaded only while the first child is the "@DUMMY@" placeholder, so
             ' expanding a node again does not add its folders twice.
@@ -231,7 +231,7 @@ ErrorHandler:
                         ' the variable unchanged, which would carry True over from the previous
                         ' folder.
                         bHasSubfolders = False
-                        bHasSubfolders = objMailFolder.Fields(&H360A000B) 'PR_SUBFOLDERS
+                        bHasSubfolders = objMailFolder.Fields(CdoPR_SUBFOLDERS)
                         If bHasSubfolders = True Then
                             ' A placeholder child gives the node an expand glyph; its real
                             ' children are loaded in trvMain_AfterExpand.
@@ -290,7 +290,7 @@ ErrorHandler:
             ' Starts empty so that a failed property read falls through to the store check instead
             ' of matching a class.
             sClass = ""
-            sClass = objMailFolder.Fields(&H3613001E) 'PR_CONTAINER_CLASS
+            sClass = objMailFolder.Fields(CdoPR_CONTAINER_CLASS)
             If Err.Number = 0 And sClass <> "" Then
                 Select Case sClass
                     Case "IPF.Note"
@@ -307,10 +307,10 @@ ErrorHandler:
                         GetMailFolderType = 10
                     Case Else
                         ' Any other non-empty container class gets image 11; an empty class gets
-                        ' 12 unless the folder is "Inbox" in a kind 3 or 4 store, which gets 5.
+                        ' 12 unless the folder is "Inbox" in a mailbox store, which gets 5.
                         GetMailFolderType = 11
                 End Select
-            ElseIf objMailFolder.Store.StoreKind = 3 Or objMailFolder.Store.StoreKind = 4 Then
+            ElseIf objMailFolder.Store.StoreKind = Redemption.TxStoreKind.skPrimaryExchangeMailbox Or objMailFolder.Store.StoreKind = Redemption.TxStoreKind.skDelegateExchangeMailbox Then
                 Select Case objMailFolder.Name
                     Case "Inbox"
                         GetMailFolderType = 5

@@ -422,24 +422,24 @@ EH:
         ' resumes.
         DispACERules = "None"
         Select Case DisptmpACE.Rights
-            ' Both 0 and 1024 are shown as "None".
-            Case 1024, 0
+            ' Both 0 and ROLE_NONE are shown as "None".
+            Case rdoAccessRights.ROLE_NONE, 0
                 DispACERules = "None"
-            Case 1051
+            Case rdoAccessRights.ROLE_AUTHOR
                 DispACERules = "Author"
-            Case 1026
+            Case rdoAccessRights.ROLE_CONTRIBUTOR
                 DispACERules = "Contributor"
-            Case 1147
+            Case rdoAccessRights.ROLE_EDITOR
                 DispACERules = "Editor"
-            Case 1043
+            Case rdoAccessRights.ROLE_NONEDITING_AUTHOR
                 DispACERules = "Nonediting Author"
-            Case 2043
+            Case rdoAccessRights.ROLE_OWNER
                 DispACERules = "Owner"
-            Case 1179
+            Case rdoAccessRights.ROLE_PUBLISH_AUTHOR
                 DispACERules = "Publishing Author"
-            Case 1275
+            Case rdoAccessRights.ROLE_PUBLISH_EDITOR
                 DispACERules = "Publishing Editor"
-            Case 1025
+            Case rdoAccessRights.ROLE_REVIEWER
                 DispACERules = "Reviewer"
             Case Else
                 DispACERules = "Custom"

@@ -222,10 +222,8 @@ ErrHandler:
                             chkFolderContact.Enabled = True
                             cmdProperties.Enabled = True
                         End If
-                        ' With Option Strict Off, IIf's 1 and 0 convert to CheckState.Checked and
-                        ' CheckState.Unchecked.
-                        chkCreateItems.CheckState = IIf(FldrAces(idx).CanCreateItems, 1, 0)
-                        chkCreateSubFolders.CheckState = IIf(FldrAces(idx).CanCreateSubFolders, 1, 0)
+                        chkCreateItems.CheckState = IIf(FldrAces(idx).CanCreateItems, CheckState.Checked, CheckState.Unchecked)
+                        chkCreateSubFolders.CheckState = IIf(FldrAces(idx).CanCreateSubFolders, CheckState.Checked, CheckState.Unchecked)
                         ' "All" takes precedence over "Own" when both flags are set, since only
                         ' one radio button in the group can be checked.
                         If FldrAces(idx).CanDeleteAll Then
@@ -242,10 +240,10 @@ ErrHandler:
                         Else
                             rdbEditNone.Checked = True
                         End If
-                        chkFolderContact.CheckState = IIf(FldrAces(idx).IsFolderContact, 1, 0)
-                        chkFolderOwner.CheckState = IIf(FldrAces(idx).IsFolderOwner, 1, 0)
-                        chkFolderVisible.CheckState = IIf(FldrAces(idx).IsFolderVisible, 1, 0)
-                        chkReadItems.CheckState = IIf(FldrAces(idx).CanReadItems, 1, 0)
+                        chkFolderContact.CheckState = IIf(FldrAces(idx).IsFolderContact, CheckState.Checked, CheckState.Unchecked)
+                        chkFolderOwner.CheckState = IIf(FldrAces(idx).IsFolderOwner, CheckState.Checked, CheckState.Unchecked)
+                        chkFolderVisible.CheckState = IIf(FldrAces(idx).IsFolderVisible, CheckState.Checked, CheckState.Unchecked)
+                        chkReadItems.CheckState = IIf(FldrAces(idx).CanReadItems, CheckState.Checked, CheckState.Unchecked)
                         cmbRole.Text = FldrAces(idx).RightsText
                         Exit For
                     End If

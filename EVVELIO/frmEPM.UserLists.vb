@@ -363,7 +363,7 @@ ExitHandler:
                 FldrAces(intID).IsFolderContact = True
                 FldrAces(intID).IsFolderOwner = True
                 FldrAces(intID).IsFolderVisible = True
-                FldrAces(intID).Rights = 2043
+                FldrAces(intID).Rights = Redemption.rdoAccessRights.ROLE_OWNER
                 FldrAces(intID).RightsText = "Owner"
 
             Case "Publishing Editor"
@@ -377,7 +377,7 @@ ExitHandler:
                 FldrAces(intID).IsFolderContact = False
                 FldrAces(intID).IsFolderOwner = False
                 FldrAces(intID).IsFolderVisible = True
-                FldrAces(intID).Rights = 1275
+                FldrAces(intID).Rights = Redemption.rdoAccessRights.ROLE_PUBLISH_EDITOR
                 FldrAces(intID).RightsText = "Publishing Editor"
 
             Case "Editor"
@@ -391,7 +391,7 @@ ExitHandler:
                 FldrAces(intID).IsFolderContact = False
                 FldrAces(intID).IsFolderOwner = False
                 FldrAces(intID).IsFolderVisible = True
-                FldrAces(intID).Rights = 1147
+                FldrAces(intID).Rights = Redemption.rdoAccessRights.ROLE_EDITOR
                 FldrAces(intID).RightsText = "Editor"
 
             Case "Publishing Author"
@@ -405,7 +405,7 @@ ExitHandler:
                 FldrAces(intID).IsFolderContact = False
                 FldrAces(intID).IsFolderOwner = False
                 FldrAces(intID).IsFolderVisible = True
-                FldrAces(intID).Rights = 1179
+                FldrAces(intID).Rights = Redemption.rdoAccessRights.ROLE_PUBLISH_AUTHOR
                 FldrAces(intID).RightsText = "Publishing Author"
 
             Case "Author"
@@ -419,7 +419,7 @@ ExitHandler:
                 FldrAces(intID).IsFolderContact = False
                 FldrAces(intID).IsFolderOwner = False
                 FldrAces(intID).IsFolderVisible = True
-                FldrAces(intID).Rights = 1051
+                FldrAces(intID).Rights = Redemption.rdoAccessRights.ROLE_AUTHOR
                 FldrAces(intID).RightsText = "Author"
 
             Case "Nonediting Author"
@@ -433,7 +433,7 @@ ExitHandler:
                 FldrAces(intID).IsFolderContact = False
                 FldrAces(intID).IsFolderOwner = False
                 FldrAces(intID).IsFolderVisible = True
-                FldrAces(intID).Rights = 1043
+                FldrAces(intID).Rights = Redemption.rdoAccessRights.ROLE_NONEDITING_AUTHOR
                 FldrAces(intID).RightsText = "Nonediting Author"
 
             Case "Reviewer"
@@ -447,7 +447,7 @@ ExitHandler:
                 FldrAces(intID).IsFolderContact = False
                 FldrAces(intID).IsFolderOwner = False
                 FldrAces(intID).IsFolderVisible = True
-                FldrAces(intID).Rights = 1025
+                FldrAces(intID).Rights = Redemption.rdoAccessRights.ROLE_REVIEWER
                 FldrAces(intID).RightsText = "Reviewer"
 
             Case "Contributor"
@@ -461,7 +461,7 @@ ExitHandler:
                 FldrAces(intID).IsFolderContact = False
                 FldrAces(intID).IsFolderOwner = False
                 FldrAces(intID).IsFolderVisible = True
-                FldrAces(intID).Rights = 1026
+                FldrAces(intID).Rights = Redemption.rdoAccessRights.ROLE_CONTRIBUTOR
                 FldrAces(intID).RightsText = "Contributor"
 
             Case "None"
@@ -475,7 +475,7 @@ ExitHandler:
                 FldrAces(intID).IsFolderContact = False
                 FldrAces(intID).IsFolderOwner = False
                 FldrAces(intID).IsFolderVisible = True
-                FldrAces(intID).Rights = 1024
+                FldrAces(intID).Rights = Redemption.rdoAccessRights.ROLE_NONE
                 FldrAces(intID).RightsText = "None"
 
             ' Any other role text is treated as custom: the flags come from the checkboxes and

@@ -6,10 +6,6 @@ Partial Friend Class frmEPM
     '##ModelId=33C35A6C00EA
     Private Sub cmdApply_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cmdApply.Click
 
-        Dim x As Short
-        Dim strSource As String
-
-
         On Error GoTo ErrorHandler
 
         Me.Cursor = System.Windows.Forms.Cursors.WaitCursor
@@ -75,8 +71,6 @@ ErrorHandler:
 
     '##ModelId=33C35AFB0128
     Private Sub cmdReportAll_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cmdReportAll.Click
-        Dim strSource As String
-
         On Error GoTo ErrorHandler
 
         If bActive = True Then
@@ -110,8 +104,6 @@ ErrorHandler:
 
     '##ModelId=33C35A2C0142
     Private Sub cmdReportSelected_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cmdReportSelected.Click
-        Dim strSource As String
-
         On Error GoTo ErrorHandler
 
         If bActive = True Then
@@ -144,8 +136,6 @@ ErrorHandler:
 
     '##ModelId=33C35A360040
     Public Sub mnuExit_Click(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles mnuExit.Click
-        Dim strSource As String
-
         On Error GoTo ErrorHandler
 
         ' The menu reuses the Exit button handler, so both paths close the same way.
@@ -163,9 +153,7 @@ ErrorHandler:
 
     '##ModelId=33C35A4B001F
     Private Sub ValueChanged(ByRef bFlag As Boolean)
-        Dim g As Short
         Dim l As Short
-        Dim strSource As String
         Dim strUserName As String
         Dim i As Short
         Dim s As String
@@ -361,8 +349,6 @@ ErrorHandler:
     End Sub
 
     Private Sub chkCreateItems_CheckStateChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles chkCreateItems.CheckStateChanged
-        Dim strSource As String
-
         On Error GoTo ErrorHandler
 
         Me.Cursor = System.Windows.Forms.Cursors.WaitCursor
@@ -386,8 +372,6 @@ ErrorHandler:
 
     '##ModelId=33C35A500271
     Private Sub chkCreateSubFolders_CheckStateChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles chkCreateSubFolders.CheckStateChanged
-        Dim strSource As String
-
         On Error GoTo ErrorHandler
 
         Me.Cursor = System.Windows.Forms.Cursors.WaitCursor
@@ -407,8 +391,6 @@ ErrorHandler:
 
     '##ModelId=33C35A5902BC
     Private Sub chkFolderContact_CheckStateChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles chkFolderContact.CheckStateChanged
-        Dim strSource As String
-
         On Error GoTo ErrorHandler
 
         Me.Cursor = System.Windows.Forms.Cursors.WaitCursor
@@ -428,8 +410,6 @@ ErrorHandler:
 
     '##ModelId=33C35A610094
     Private Sub chkFolderOwner_CheckStateChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles chkFolderOwner.CheckStateChanged
-        Dim strSource As String
-
         On Error GoTo ErrorHandler
 
         Me.Cursor = System.Windows.Forms.Cursors.WaitCursor
@@ -449,8 +429,6 @@ ErrorHandler:
 
     '##ModelId=33C35A70006D
     Private Sub chkFolderVisible_CheckStateChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles chkFolderVisible.CheckStateChanged
-        Dim strSource As String
-
         On Error GoTo ErrorHandler
 
         Me.Cursor = System.Windows.Forms.Cursors.WaitCursor
@@ -470,8 +448,6 @@ ErrorHandler:
 
     '##ModelId=33C35A7D03A9
     Private Sub chkReadItems_CheckStateChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles chkReadItems.CheckStateChanged
-        Dim strSource As String
-
         On Error GoTo ErrorHandler
 
         Me.Cursor = System.Windows.Forms.Cursors.WaitCursor
@@ -491,8 +467,6 @@ ErrorHandler:
 
     '##ModelId=33C35A8F0138
     Private Sub optDelete_CheckedChanged(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles rdbDeleteAll.CheckedChanged, rdbDeleteOwn.CheckedChanged, rdbDeleteNone.CheckedChanged
-        Dim strSource As String
-
         On Error GoTo ErrorHandler
 
         Me.Cursor = System.Windows.Forms.Cursors.WaitCursor
@@ -514,8 +488,6 @@ ErrorHandler:
 
     '##ModelId=33C35A9C0099
     Private Sub optEdit_CheckedChanged(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles rdbEditAll.CheckedChanged, rdbEditOwn.CheckedChanged, rdbEditNone.CheckedChanged
-        Dim strSource As String
-
         On Error GoTo ErrorHandler
 
         Me.Cursor = System.Windows.Forms.Cursors.WaitCursor

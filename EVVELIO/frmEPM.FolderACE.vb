@@ -20,24 +20,17 @@ Partial Friend Class frmEPM
         Dim i As Integer
         Dim j As Integer
         Dim bFound As Boolean
-        Dim bFoundUser As Boolean
-        Dim AddUser As Boolean
         Dim NewAddress As RDOAddressEntry
         Dim rdoFldr As RDOFolder
         Dim rdoACLobj As RDOACL
         Dim rdoNewAce As RDOACE = Nothing
         Dim strEntryId As String
         Dim strStoreId As String
-        Dim lResponse As Integer
         Dim optx As ComboType
-        Dim sProcName As String
         Dim ACLIdx As Integer
         Dim lUBC As Integer
-        Dim ACLRights As Integer
 
         If Nodex.Checked Then
-
-            sProcName = "UpdateFolderACE"
 
             LogInfo("Processing Folder: " & Nodex.Text)
 
@@ -74,7 +67,7 @@ Partial Friend Class frmEPM
                                     ' because two IDs for the same object can differ as
                                     ' strings; Default and Anonymous have none, so they are
                                     ' not compared (a failed compare would run the Delete).
-                                    If (rdoACLobj.Item(ACLIdx).Name <> "Default") AndAlso (rdoACLobj.Item(ACLIdx).Name <> "Anonymous") AndAlso RDO_Session.CompareEntryIDs(CStr(rdoACLobj.Item(ACLIdx).EntryID), CStr(RDO_Session.CurrentUser.EntryID)) = False Then
+                                    If (rdoACLobj.Item(ACLIdx).Name <> "Default") AndAlso (rdoACLobj.Item(ACLIdx).Name <> "Anonymous") AndAlso RDO_Session.CompareEntryIDs(rdoACLobj.Item(ACLIdx).EntryID, RDO_Session.CurrentUser.EntryID) = False Then
                                         rdoACLobj.Item(ACLIdx).Delete()
                                     End If
                                 Next ACLIdx
@@ -82,7 +75,7 @@ Partial Friend Class frmEPM
                                 ' are forced to ROLE_OWNER whatever was chosen for it. An entry
                                 ' without an entry ID (Default, Anonymous) is not compared.
                                 For i = 0 To UBound(FldrAces)
-                                    If FldrAces(i).EntryId <> "" AndAlso RDO_Session.CompareEntryIDs(FldrAces(i).EntryId, CStr(RDO_Session.CurrentUser.EntryID)) = True Then
+                                    If FldrAces(i).EntryId <> "" AndAlso RDO_Session.CompareEntryIDs(FldrAces(i).EntryId, RDO_Session.CurrentUser.EntryID) = True Then
                                         bFound = True
                                         FldrAces(i).Rights = rdoAccessRights.ROLE_OWNER
                                         FldrAces(i).RightsText = "Owner"
@@ -109,7 +102,7 @@ Partial Friend Class frmEPM
                                     End If
                                     ' lUBC is only valid inside this block. It is either 0
                                     ' from the reset or the new last index.
-                                    FldrAces(lUBC).EntryId = CStr(RDO_Session.CurrentUser.EntryID)
+                                    FldrAces(lUBC).EntryId = RDO_Session.CurrentUser.EntryID
                                     FldrAces(lUBC).UserName = RDO_Session.CurrentUser.Name
                                     FldrAces(lUBC).Rights = rdoAccessRights.ROLE_OWNER
                                     FldrAces(lUBC).RightsText = "Owner"
@@ -132,7 +125,7 @@ Partial Friend Class frmEPM
                                                 Exit For
                                             End If
                                         Else
-                                            If CStr(rdoACLobj.Item(j).EntryID) <> "" AndAlso RDO_Session.CompareEntryIDs(CStr(rdoACLobj.Item(j).EntryID), FldrAces(i).EntryId) = True Then
+                                            If rdoACLobj.Item(j).EntryID <> "" AndAlso RDO_Session.CompareEntryIDs(rdoACLobj.Item(j).EntryID, FldrAces(i).EntryId) = True Then
                                                 rdoNewAce = rdoACLobj.Item(j)
                                                 bFound = True
                                                 Exit For
@@ -157,11 +150,10 @@ Partial Friend Class frmEPM
                                         End If
                                     End If
                                     If Not (rdoNewAce Is Nothing) Then
-                                        ACLRights = CInt(FldrAces(i).Rights)
                                         ' These nine values are written to Rights unchanged.
                                         ' Any other value is treated as custom and applied
                                         ' flag by flag from the stored booleans.
-                                        Select Case ACLRights
+                                        Select Case FldrAces(i).Rights
                                             Case rdoAccessRights.ROLE_OWNER
                                                 rdoNewAce.Rights = rdoAccessRights.ROLE_OWNER
                                             Case rdoAccessRights.ROLE_PUBLISH_EDITOR
@@ -207,7 +199,7 @@ Partial Friend Class frmEPM
                                 For i = 0 To UBound(FldrAces)
                                     ' This is the same owner rule as overwrite: the current
                                     ' user's entry is forced to ROLE_OWNER.
-                                    If FldrAces(i).EntryId <> "" AndAlso RDO_Session.CompareEntryIDs(FldrAces(i).EntryId, CStr(RDO_Session.CurrentUser.EntryID)) = True Then
+                                    If FldrAces(i).EntryId <> "" AndAlso RDO_Session.CompareEntryIDs(FldrAces(i).EntryId, RDO_Session.CurrentUser.EntryID) = True Then
                                         bFound = True
                                         FldrAces(i).Rights = rdoAccessRights.ROLE_OWNER
                                         FldrAces(i).RightsText = "Owner"
@@ -228,7 +220,7 @@ Partial Friend Class frmEPM
                                         ReDim Preserve FldrAces(lUBC)
                                         bFldrAceEmpty = False
                                     End If
-                                    FldrAces(lUBC).EntryId = CStr(RDO_Session.CurrentUser.EntryID)
+                                    FldrAces(lUBC).EntryId = RDO_Session.CurrentUser.EntryID
                                     FldrAces(lUBC).UserName = RDO_Session.CurrentUser.Name
                                     FldrAces(lUBC).Rights = rdoAccessRights.ROLE_OWNER
                                     FldrAces(lUBC).RightsText = "Owner"
@@ -248,7 +240,7 @@ Partial Friend Class frmEPM
                                                 Exit For
                                             End If
                                         Else
-                                            If CStr(rdoACLobj.Item(j).EntryID) <> "" AndAlso RDO_Session.CompareEntryIDs(CStr(rdoACLobj.Item(j).EntryID), FldrAces(i).EntryId) = True Then
+                                            If rdoACLobj.Item(j).EntryID <> "" AndAlso RDO_Session.CompareEntryIDs(rdoACLobj.Item(j).EntryID, FldrAces(i).EntryId) = True Then
                                                 rdoNewAce = rdoACLobj.Item(j)
                                                 bFound = True
                                                 Exit For
@@ -270,11 +262,10 @@ Partial Friend Class frmEPM
                                         ' Rights are only applied to entries this pass has
                                         ' just added.
                                         If Not (rdoNewAce Is Nothing) Then
-                                            ACLRights = CInt(FldrAces(i).Rights)
                                             ' This is the same mapping as the other operations:
                                             ' the nine listed values are written as Rights, and
                                             ' any other value is set flag by flag.
-                                            Select Case ACLRights
+                                            Select Case FldrAces(i).Rights
                                                 Case rdoAccessRights.ROLE_OWNER
                                                     rdoNewAce.Rights = rdoAccessRights.ROLE_OWNER
                                                 Case rdoAccessRights.ROLE_PUBLISH_EDITOR
@@ -321,7 +312,7 @@ Partial Friend Class frmEPM
                                 For i = 0 To UBound(FldrAces)
                                     ' The owner rule is applied here too, so a listed current
                                     ' user keeps ROLE_OWNER.
-                                    If FldrAces(i).EntryId <> "" AndAlso RDO_Session.CompareEntryIDs(FldrAces(i).EntryId, CStr(RDO_Session.CurrentUser.EntryID)) = True Then
+                                    If FldrAces(i).EntryId <> "" AndAlso RDO_Session.CompareEntryIDs(FldrAces(i).EntryId, RDO_Session.CurrentUser.EntryID) = True Then
                                         bFound = True
                                         FldrAces(i).Rights = rdoAccessRights.ROLE_OWNER
                                         FldrAces(i).RightsText = "Owner"
@@ -341,7 +332,7 @@ Partial Friend Class frmEPM
                                         ReDim Preserve FldrAces(lUBC)
                                         bFldrAceEmpty = False
                                     End If
-                                    FldrAces(lUBC).EntryId = CStr(RDO_Session.CurrentUser.EntryID)
+                                    FldrAces(lUBC).EntryId = RDO_Session.CurrentUser.EntryID
                                     FldrAces(lUBC).UserName = RDO_Session.CurrentUser.Name
                                     FldrAces(lUBC).Rights = rdoAccessRights.ROLE_OWNER
                                     FldrAces(lUBC).RightsText = "Owner"
@@ -361,7 +352,7 @@ Partial Friend Class frmEPM
                                                 Exit For
                                             End If
                                         Else
-                                            If CStr(rdoACLobj.Item(j).EntryID) <> "" AndAlso RDO_Session.CompareEntryIDs(CStr(rdoACLobj.Item(j).EntryID), FldrAces(i).EntryId) = True Then
+                                            If rdoACLobj.Item(j).EntryID <> "" AndAlso RDO_Session.CompareEntryIDs(rdoACLobj.Item(j).EntryID, FldrAces(i).EntryId) = True Then
                                                 rdoNewAce = rdoACLobj.Item(j)
                                                 bFound = True
                                                 Exit For
@@ -373,8 +364,7 @@ Partial Friend Class frmEPM
                                         ' A found entry has its rights replaced. The same nine
                                         ' values are written directly and anything else is set
                                         ' flag by flag.
-                                        ACLRights = CInt(FldrAces(i).Rights)
-                                        Select Case ACLRights
+                                        Select Case FldrAces(i).Rights
                                             Case rdoAccessRights.ROLE_OWNER
                                                 rdoNewAce.Rights = rdoAccessRights.ROLE_OWNER
                                             Case rdoAccessRights.ROLE_PUBLISH_EDITOR
@@ -416,7 +406,7 @@ Partial Friend Class frmEPM
                                 For i = 0 To UBound(FldrAces)
                                     ' The current user's entry is forced to ROLE_OWNER before
                                     ' anything is applied.
-                                    If FldrAces(i).EntryId <> "" AndAlso RDO_Session.CompareEntryIDs(FldrAces(i).EntryId, CStr(RDO_Session.CurrentUser.EntryID)) = True Then
+                                    If FldrAces(i).EntryId <> "" AndAlso RDO_Session.CompareEntryIDs(FldrAces(i).EntryId, RDO_Session.CurrentUser.EntryID) = True Then
                                         bFound = True
                                         FldrAces(i).Rights = rdoAccessRights.ROLE_OWNER
                                         FldrAces(i).RightsText = "Owner"
@@ -437,7 +427,7 @@ Partial Friend Class frmEPM
                                         ReDim Preserve FldrAces(lUBC)
                                         bFldrAceEmpty = False
                                     End If
-                                    FldrAces(lUBC).EntryId = CStr(RDO_Session.CurrentUser.EntryID)
+                                    FldrAces(lUBC).EntryId = RDO_Session.CurrentUser.EntryID
                                     FldrAces(lUBC).UserName = RDO_Session.CurrentUser.Name
                                     FldrAces(lUBC).Rights = rdoAccessRights.ROLE_OWNER
                                     FldrAces(lUBC).RightsText = "Owner"
@@ -456,7 +446,7 @@ Partial Friend Class frmEPM
                                                 Exit For
                                             End If
                                         Else
-                                            If CStr(rdoACLobj.Item(j).EntryID) <> "" AndAlso RDO_Session.CompareEntryIDs(CStr(rdoACLobj.Item(j).EntryID), FldrAces(i).EntryId) = True Then
+                                            If rdoACLobj.Item(j).EntryID <> "" AndAlso RDO_Session.CompareEntryIDs(rdoACLobj.Item(j).EntryID, FldrAces(i).EntryId) = True Then
                                                 rdoNewAce = rdoACLobj.Item(j)
                                                 bFound = True
                                                 Exit For
@@ -479,10 +469,9 @@ Partial Friend Class frmEPM
                                     End If
                                     If Not (rdoNewAce Is Nothing) Then
                                         'set the permissions
-                                        ACLRights = CInt(FldrAces(i).Rights)
                                         ' The nine listed values are written as Rights. Any
                                         ' other value is applied flag by flag.
-                                        Select Case ACLRights
+                                        Select Case FldrAces(i).Rights
                                             Case rdoAccessRights.ROLE_OWNER
                                                 rdoNewAce.Rights = rdoAccessRights.ROLE_OWNER
                                             Case rdoAccessRights.ROLE_PUBLISH_EDITOR
@@ -565,13 +554,9 @@ ERR_PROC:
 
         Dim strEntryId As String
         Dim strStoreId As String
-        Dim lResponse As Integer
-        Dim sProcName As String
         Dim ACLIdx As Integer
 
         If Nodex.Checked Then
-            sProcName = "DeleteFolderACE"
-
             LogInfo("Processing Folder: " & Nodex.Text)
 
             strEntryId = Nodex.Name
@@ -595,7 +580,7 @@ ERR_PROC:
                                     ' user and it is not the current user. This keeps the
                                     ' folder's owner in place. An entry without an entry ID
                                     ' (Default, Anonymous) is not compared.
-                                    If CStr(rdoACLobj.Item(ACLIdx).EntryID) <> "" AndAlso RDO_Session.CompareEntryIDs(CStr(rdoACLobj.Item(ACLIdx).EntryID), FldrDeleteAces(i).EntryId) = True AndAlso RDO_Session.CompareEntryIDs(CStr(rdoACLobj.Item(ACLIdx).EntryID), CStr(RDO_Session.CurrentUser.EntryID)) = False Then
+                                    If rdoACLobj.Item(ACLIdx).EntryID <> "" AndAlso RDO_Session.CompareEntryIDs(rdoACLobj.Item(ACLIdx).EntryID, FldrDeleteAces(i).EntryId) = True AndAlso RDO_Session.CompareEntryIDs(rdoACLobj.Item(ACLIdx).EntryID, RDO_Session.CurrentUser.EntryID) = False Then
                                         rdoACLobj.Item(ACLIdx).Delete()
                                         ' Only the first match is deleted. Leaving the loop
                                         ' also avoids reading indexes that shifted after

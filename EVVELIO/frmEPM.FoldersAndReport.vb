@@ -209,7 +209,6 @@ ErrorHandler:
         Dim bHasSubfolders As Boolean = False
         Dim node As TreeNode
         Dim iImageType As Short
-        Dim objNextLevel As TreeNode
         bHasSubfolders = rdoParentFolder.Fields(CdoPR_SUBFOLDERS)
         If bHasSubfolders = True Then
             ' Children are loaded only while the first child is the "@DUMMY@" placeholder, so
@@ -235,7 +234,7 @@ ErrorHandler:
                         If bHasSubfolders = True Then
                             ' A placeholder child gives the node an expand glyph; its real
                             ' children are loaded in trvMain_AfterExpand.
-                            objNextLevel = trvMain.Nodes.Find(node.Name, True)(0).Nodes.Add("", "@DUMMY@", 1, 2)
+                            Call trvMain.Nodes.Find(node.Name, True)(0).Nodes.Add("", "@DUMMY@", 1, 2)
                             If bRecurse = True Then
                                 Call FillFolder(node, objMailFolder, True)
                             End If

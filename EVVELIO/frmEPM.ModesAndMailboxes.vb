@@ -549,7 +549,6 @@ EH:
         Dim intRecordCnt As Short
         Dim bRecordExists As Boolean
         Dim intCount As Integer
-        Dim BelnorelItem As ListViewItem
         Dim RDOAddressBook As Redemption.RDOAddressBook
         Dim RDORecipients As Redemption.RDORecipients
         Dim RDORecipient As Redemption.RDORecipient
@@ -592,7 +591,7 @@ EH:
                         FldrDeleteAces(intRecordCnt).UserName = RDORecipient.Name
                         FldrDeleteAces(intRecordCnt).Rights = 0
                         FldrDeleteAces(intRecordCnt).RightsText = "None"
-                        BelnorelItem = lvwUserListRemove.Items.Add(FldrDeleteAces(intRecordCnt).EntryId, FldrDeleteAces(intRecordCnt).UserName, "")
+                        lvwUserListRemove.Items.Add(FldrDeleteAces(intRecordCnt).EntryId, FldrDeleteAces(intRecordCnt).UserName, "")
                     End If
                 Next RDORecipient
             End If

@@ -86,7 +86,6 @@ Partial Friend Class frmEPM
                             ' An ACL with no entries has no item 0. The error goes to the handler,
                             ' which logs it and resumes at the next line.
                             lvwSelectedFolder.Items.Item(0).Selected = True
-                            artist = lvwSelectedFolder.FocusedItem
                         End If
                     End If
                 Case Else
@@ -153,7 +152,6 @@ Partial Friend Class frmEPM
                                 End If
                             Next
                             lvwUserList.Items.Item(0).Selected = True
-                            artist = lvwUserList.FocusedItem
                         End If
 
                         Select Case m_Btn

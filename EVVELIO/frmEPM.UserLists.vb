@@ -17,7 +17,6 @@ Partial Friend Class frmEPM
 
         Dim bFound As Boolean
         Dim I As Integer
-        Dim lvwListViewItem As Windows.Forms.ListViewItem
 
         Dim RDO_AdrBook As Redemption.RDOAddressBook = RDO_Session.AddressBook
         If RDO_AdrBook Is Nothing Then GoTo ExitCmdAdd
@@ -75,7 +74,7 @@ Partial Friend Class frmEPM
 
                 ' The item key is the EntryID. The remove handlers find the array entry by
                 ' FocusedItem.Name, so the key and the array entry must stay in step.
-                lvwListViewItem = lvwUserListReport.Items.Add(FldrReportAces(iFldrAce).EntryId, FldrReportAces(iFldrAce).UserName, "")
+                lvwUserListReport.Items.Add(FldrReportAces(iFldrAce).EntryId, FldrReportAces(iFldrAce).UserName, "")
                 ' A reporting list with at least one user clears the all-users option. Removing
                 ' the last user sets it again.
                 chkAllUsers.Checked = False
@@ -133,7 +132,6 @@ ExitHandler:
     ''' </summary>
     Private Sub cmdRemove_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cmdRemove.Click
         On Error GoTo ErrHandler  'The error handling code starts here...
-        Dim lvwListViewItem As Windows.Forms.ListViewItem
         Me.Cursor = Windows.Forms.Cursors.WaitCursor
 
         Dim I, iFldrAce As Short
@@ -179,7 +177,6 @@ ExitCmdRemove:
         ' or property lookup.
         If lvwUserList.Items.Count > 0 Then lvwUserList.Items(0).Focused = True
         If lvwUserList.Items.Count > 0 Then lvwUserList.Items(0).Selected = True
-        lvwListViewItem = lvwUserList.FocusedItem
         ValueChanged(True)
         bApply = False
         Me.Cursor = Windows.Forms.Cursors.Default
@@ -200,7 +197,6 @@ ExitHandler:
     ''' </summary>
     Private Sub cmdRemoveRemove_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cmdRemoveRemove.Click
         On Error GoTo ErrHandler  'The error handling code starts here...
-        Dim lvwListViewItem As Windows.Forms.ListViewItem
         Me.Cursor = Windows.Forms.Cursors.WaitCursor
 
         Dim I, iFldrAce As Short
@@ -237,7 +233,6 @@ ExitHandler:
 ExitCmdRemove:
 
         If lvwUserListRemove.Items.Count > 0 Then lvwUserListRemove.Items(0).Selected = True
-        lvwListViewItem = lvwUserListRemove.FocusedItem
         ValueChanged(True)
         bApply = False
         Me.Cursor = Windows.Forms.Cursors.Default
@@ -259,7 +254,6 @@ ExitHandler:
     ''' </summary>
     Private Sub cmdRemoveReport_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cmdRemoveReport.Click
         On Error GoTo ErrHandler  'The error handling code starts here...
-        Dim lvwListViewItem As Windows.Forms.ListViewItem
         Me.Cursor = Windows.Forms.Cursors.WaitCursor
 
         Dim I, iFldrAce As Short
@@ -297,7 +291,6 @@ ExitHandler:
 ExitCmdRemove:
 
         If lvwUserListReport.Items.Count > 0 Then lvwUserListReport.Items(0).Selected = True
-        lvwListViewItem = lvwUserListReport.FocusedItem
         ValueChanged(True)
         bApply = False
         Me.Cursor = Windows.Forms.Cursors.Default

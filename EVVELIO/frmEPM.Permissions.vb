@@ -11,7 +11,7 @@ Partial Friend Class frmEPM
         Dim idx As Short
         ' if a permissions change is made populate the fldraces() array
         ' as well as the folder property of the permissions user list
-        Dim artist As ListViewItem
+        Dim lvwListViewItem As ListViewItem
         On Error GoTo ErrHandler
         Me.Cursor = Cursors.WaitCursor
         StatusBar1.Items(1).Text = "Loading Users"
@@ -73,11 +73,11 @@ Partial Friend Class frmEPM
                                     FldrAces(ACECount).RightsText = DispACERules(rdoSectionACE)
                                     ' The item key is the EntryId, and the same EntryId is later
                                     ' used to look up the entry in FldrAces.
-                                    artist = lvwSelectedFolder.Items.Add(FldrAces(ACECount).EntryId, FldrAces(ACECount).UserName, "")
-                                    If artist.SubItems.Count > 1 Then
-                                        artist.SubItems.Item(1).Text = FldrAces(ACECount).RightsText
+                                    lvwListViewItem = lvwSelectedFolder.Items.Add(FldrAces(ACECount).EntryId, FldrAces(ACECount).UserName, "")
+                                    If lvwListViewItem.SubItems.Count > 1 Then
+                                        lvwListViewItem.SubItems.Item(1).Text = FldrAces(ACECount).RightsText
                                     Else
-                                        artist.SubItems.Insert(1, New System.Windows.Forms.ListViewItem.ListViewSubItem(Nothing, FldrAces(ACECount).RightsText))
+                                        lvwListViewItem.SubItems.Insert(1, New System.Windows.Forms.ListViewItem.ListViewSubItem(Nothing, FldrAces(ACECount).RightsText))
                                     End If
                                 Else
                                     ACECount = ACECount - 1
@@ -132,18 +132,18 @@ Partial Friend Class frmEPM
                                     FldrAces(ACECount).UserName = rdoSectionACE.Name
                                     FldrAces(ACECount).Rights = rdoSectionACE.Rights
                                     FldrAces(ACECount).RightsText = DispACERules(rdoSectionACE)
-                                    artist = lvwUserList.Items.Add(FldrAces(ACECount).EntryId, FldrAces(ACECount).UserName, "")
-                                    If Not artist Is Nothing Then
+                                    lvwListViewItem = lvwUserList.Items.Add(FldrAces(ACECount).EntryId, FldrAces(ACECount).UserName, "")
+                                    If Not lvwListViewItem Is Nothing Then
                                         ' Process the rights if the toolbar text designates
                                         ' Single Folder, System Folder or Multiple Folder settings
                                         Select Case m_Btn
                                             Case "btnDeleteM", "btnDeleteP" ' don't process here
 
                                             Case Else
-                                                If artist.SubItems.Count > 1 Then
-                                                    artist.SubItems.Item(1).Text = FldrAces(ACECount).RightsText
+                                                If lvwListViewItem.SubItems.Count > 1 Then
+                                                    lvwListViewItem.SubItems.Item(1).Text = FldrAces(ACECount).RightsText
                                                 Else
-                                                    artist.SubItems.Insert(1, New System.Windows.Forms.ListViewItem.ListViewSubItem(Nothing, FldrAces(ACECount).RightsText))
+                                                    lvwListViewItem.SubItems.Insert(1, New System.Windows.Forms.ListViewItem.ListViewSubItem(Nothing, FldrAces(ACECount).RightsText))
                                                 End If
                                         End Select
                                     End If

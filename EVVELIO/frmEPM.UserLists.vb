@@ -136,12 +136,12 @@ ExitHandler:
 
         Dim I, iFldrAce As Short
         Dim UpperBound As Short
-        Dim bFound As Short
+        Dim iFound As Short
         Dim Y As Short
         If lvwUserList.FocusedItem Is Nothing Then GoTo ExitCmdRemove
         If bFldrAceEmpty = True Then GoTo ExitCmdRemove
         iFldrAce = UBound(FldrAces)
-        bFound = 0
+        iFound = 0
         For I = 0 To iFldrAce
             If lvwUserList.FocusedItem.Name = FldrAces(I).EntryId Then
                 ' A single remaining entry cannot be shrunk to size zero. The array is erased
@@ -157,7 +157,7 @@ ExitHandler:
                     ' Example: UBound 3 with the match at 1 copies 2 to 1 and 3 to 2, then shrinks
                     ' to UBound 2.
                     UpperBound = UBound(FldrAces) - 1
-                    For Y = bFound To UpperBound
+                    For Y = iFound To UpperBound
                         FldrAces(Y) = FldrAces(Y + 1)
                     Next
                     ReDim Preserve FldrAces(UBound(FldrAces) - 1)
@@ -168,7 +168,7 @@ ExitHandler:
                 lvwUserList.Items.RemoveAt(lvwUserList.FocusedItem.Index)
                 Exit For
             End If
-            bFound = bFound + 1
+            iFound = iFound + 1
         Next I
 
 ExitCmdRemove:
@@ -201,12 +201,12 @@ ExitHandler:
 
         Dim I, iFldrAce As Short
         Dim UpperBound As Short
-        Dim bFound As Short
+        Dim iFound As Short
         Dim Y As Short
         If lvwUserListRemove.FocusedItem Is Nothing Then GoTo ExitCmdRemove
         If bFldrDeleteAceEmpty = True Then GoTo ExitCmdRemove
         iFldrAce = UBound(FldrDeleteAces)
-        bFound = 0
+        iFound = 0
         For I = 0 To iFldrAce
             If lvwUserListRemove.FocusedItem.Name = FldrDeleteAces(I).EntryId Then
                 If UBound(FldrDeleteAces) <= 0 Then
@@ -217,7 +217,7 @@ ExitHandler:
                     bFldrDeleteAceEmpty = False
                 Else
                     UpperBound = UBound(FldrDeleteAces) - 1
-                    For Y = bFound To UpperBound
+                    For Y = iFound To UpperBound
                         FldrDeleteAces(Y) = FldrDeleteAces(Y + 1)
                     Next
                     ReDim Preserve FldrDeleteAces(UBound(FldrDeleteAces) - 1)
@@ -227,7 +227,7 @@ ExitHandler:
                 lvwUserListRemove.Items.RemoveAt(lvwUserListRemove.FocusedItem.Index)
                 Exit For
             End If
-            bFound = bFound + 1
+            iFound = iFound + 1
         Next I
 
 ExitCmdRemove:
@@ -258,12 +258,12 @@ ExitHandler:
 
         Dim I, iFldrAce As Short
         Dim UpperBound As Short
-        Dim bFound As Short
+        Dim iFound As Short
         Dim Y As Short
         If lvwUserListReport.FocusedItem Is Nothing Then GoTo ExitCmdRemove
         If bFldrReportAceEmpty = True Then GoTo ExitCmdRemove
         iFldrAce = UBound(FldrReportAces)
-        bFound = 0
+        iFound = 0
         For I = 0 To iFldrAce
             If lvwUserListReport.FocusedItem.Name = FldrReportAces(I).EntryId Then
                 If UBound(FldrReportAces) <= 0 Then
@@ -275,7 +275,7 @@ ExitHandler:
                     bFldrReportAceEmpty = False
                 Else
                     UpperBound = UBound(FldrReportAces) - 1
-                    For Y = bFound To UpperBound
+                    For Y = iFound To UpperBound
                         FldrReportAces(Y) = FldrReportAces(Y + 1)
                     Next
                     ReDim Preserve FldrReportAces(UBound(FldrReportAces) - 1)
@@ -285,7 +285,7 @@ ExitHandler:
                 lvwUserListReport.Items.RemoveAt(lvwUserListReport.FocusedItem.Index)
                 Exit For
             End If
-            bFound = bFound + 1
+            iFound = iFound + 1
         Next I
 
 ExitCmdRemove:

@@ -3,10 +3,6 @@ Option Explicit On
 Imports Redemption
 Partial Friend Class frmEPM
     Inherits System.Windows.Forms.Form
-#Region "Variables"
-#End Region
-#Region "Controls"
-#End Region
     ''' <summary>
     ''' The context menu is shown only when a right click lands on an item and bListItemClick was
     ''' set beforehand. A right click on empty space clears the menu.

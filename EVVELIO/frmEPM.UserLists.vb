@@ -1,10 +1,6 @@
 Partial Friend Class frmEPM
     Inherits System.Windows.Forms.Form
 
-#Region "Local variable(s)"
-
-#End Region
-
     ''' <summary>
     ''' Adds the users picked in the address book to the reporting list, skipping any whose EntryID
     ''' is already there. A new entry gets no rights except folder visibility, with Rights 0 and
